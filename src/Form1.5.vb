@@ -326,7 +326,7 @@ Partial Public Class Form1
     Private Sub Button2_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles Button2.Click
         ' Shows the preview window instead of printing directly. PrintForm1 captures the form as
         ' it looks on screen, so the PrintPage layout above is not used by this button.
-        Me.PrintForm1.PrintAction = Drawing.Printing.PrintAction.PrintToPreview
+        Me.PrintForm1.PrintAction = System.Drawing.Printing.PrintAction.PrintToPreview
         Me.PrintForm1.Print()
 
     End Sub
@@ -346,16 +346,18 @@ Partial Public Class Form1
 
 
         'Parto dicciarando le font che andrò ad utilizzare 
-        Dim objVerdana As New XFont("Verdana", 13, XFontStyle.Bold Or XFontStyle.Italic)
-        Dim objArial As New XFont("Arial", 13, XFontStyle.Regular)
-        Dim objArialB As New XFont("Arial", 13, XFontStyle.Bold)
+        Dim objVerdana As New XFont("Verdana", 13, XFontStyleEx.Bold Or XFontStyleEx.Italic)
+        Dim objArial As New XFont("Arial", 13, XFontStyleEx.Regular)
+        Dim objArialB As New XFont("Arial", 13, XFontStyleEx.Bold)
 
         'imposto le variabili per le dimensioni del Foglio 
         Dim w As String = CType(ObjPagina.Width, String)
         Dim h As String = CType(ObjPagina.Height, String)
 
         'stampo l'immagine 
-        objGrafico.DrawImage(img, New XRect(20, 20, 550, 35))
+        Dim flussoImmagine As New System.IO.MemoryStream()
+        img.Save(flussoImmagine, System.Drawing.Imaging.ImageFormat.Png)
+        objGrafico.DrawImage(XImage.FromStream(flussoImmagine), New XRect(20, 20, 550, 35))
 
         'inserisco intestazione + Percorso di selezione 
         objGrafico.DrawString(Label3.Text, objVerdana, XBrushes.Black, New XRect(20, 150, 595, 30), XStringFormat.Center) 'Text Label3  Percoso Trattrici 
