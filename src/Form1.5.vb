@@ -346,6 +346,7 @@ Partial Public Class Form1
 
 
         'Parto dicciarando le font che andrò ad utilizzare 
+        Fonts.GlobalFontSettings.FallbackFontResolver = New Snippets.Font.FailsafeFontResolver()
         Dim objVerdana As New XFont("Verdana", 13, XFontStyleEx.Bold Or XFontStyleEx.Italic)
         Dim objArial As New XFont("Arial", 13, XFontStyleEx.Regular)
         Dim objArialB As New XFont("Arial", 13, XFontStyleEx.Bold)
@@ -409,10 +410,14 @@ Partial Public Class Form1
                 nomefile = saveExcel.FileName + ".pdf"
             End If
 
-            ' Writes the file, then opens it with whatever program Windows associates with that
-            ' path.
+            ' Writes the file, then opens it with whatever program the system associates with that
+            ' path (xdg-open under Mono). Where none can open it, the file stays saved and the
+            ' program goes on.
             objDocument.Save(nomefile)
-            Process.Start(nomefile) 'visualizza il file 
+            Try
+                Process.Start(nomefile) 'visualizza il file 
+            Catch ex As System.ComponentModel.Win32Exception
+            End Try
         End If
     End Sub
 
