@@ -3,6 +3,7 @@
 Imports System.ComponentModel
 Imports System.Drawing
 Imports System.Drawing.Printing
+Imports System.Linq
 Imports System.Windows.Forms
 
 Namespace Global.Microsoft.VisualBasic.PowerPacks.Printing
@@ -44,6 +45,17 @@ Namespace Global.Microsoft.VisualBasic.PowerPacks.Printing
                     Using anteprima As New PrintPreviewDialog()
                         anteprima.Document = documento
                         anteprima.Size = Form.Size
+                        ' Mono's preview window does not print from its print button (tag 0): the
+                        ' document is sent to the printer here.
+                        For Each barra As ToolBar In anteprima.Controls.OfType(Of ToolBar)()
+                            AddHandler barra.ButtonClick,
+                                Sub(mittente As Object, e As ToolBarButtonClickEventArgs)
+                                    If Equals(e.Button.Tag, 0) Then
+                                        documento.PrintController = New StandardPrintController()
+                                        documento.Print()
+                                    End If
+                                End Sub
+                        Next
                         anteprima.ShowDialog(Form)
                     End Using
                 Else
