@@ -33,6 +33,7 @@ Partial Public Class Form1
         ' 2 item  Macchine operatrici
         ' 3 item  Macchine per la viticultura
         ' 4 item  Macchine raccolta olive
+        ' 5 item  Macchine forestali
 
         cmdscelta.Items.Add("Macchine agricole semoventi")
         ' The position of each Add becomes the SelectedIndex tested in
@@ -40,6 +41,7 @@ Partial Public Class Form1
         cmdscelta.Items.Add("Macchine operatrici")
         cmdscelta.Items.Add("Macchine per la viticultura")
         cmdscelta.Items.Add("Macchine raccolta olive")
+        cmdscelta.Items.Add("Macchine forestali")
 
         'Cancella eventuale valore preimpostato nella label
         prnlistino.Text = ""
@@ -97,7 +99,7 @@ Partial Public Class Form1
     ''' </summary>
     Private Sub cmdscelta_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdscelta.SelectedIndexChanged
 
-        ' La combobox della prima scelta (cmdscelta) contine 4 items ,
+        ' La combobox della prima scelta (cmdscelta) contine 5 items ,
         ' e una volta terminata ogni selezione agisce su cmbPrimaselez
 
         'Cambio colore delle textbox sulle selezioni
@@ -179,7 +181,7 @@ Partial Public Class Form1
 
 
         ' These indexes follow the order of Items.Add in Form1_Load: 0 semoventi, 1 operatrici, 2
-        ' viticultura, 3 olive. Reordering the items there means changing these branches too.
+        ' viticultura, 3 olive, 4 forestali. Reordering the items there means changing these branches too.
         If cmdscelta.SelectedIndex = 0 Then
 
             ' Se item1 viene selezionato (macchine agricole semoventi) :

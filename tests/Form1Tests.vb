@@ -8,7 +8,7 @@ Public Class Form1Tests
 
     <Fact>
     Public Sub Avvio_ElencaISettoriConDataEPrezzoVuoto()
-        Assert.Equal({"Macchine agricole semoventi", "Macchine operatrici", "Macchine per la viticultura", "Macchine raccolta olive"},
+        Assert.Equal({"Macchine agricole semoventi", "Macchine operatrici", "Macchine per la viticultura", "Macchine raccolta olive", "Macchine forestali"},
                      Ctl(Of ComboBox)("cmdscelta").Items.Cast(Of String)())
         Assert.Equal(Date.Today.ToLongDateString(), Ctl(Of Label)("Label6").Text)
         Assert.Equal("", Ctl(Of Label)("prnlistino").Text)
@@ -66,6 +66,7 @@ Public Class Form1Tests
     <InlineData(1, 0, 0, "", "1000", "", "11.696,00")>
     <InlineData(2, 1, 2, "", "", "", "19.810,00")>
     <InlineData(3, 2, -1, "", "", "", "420,73")>
+    <InlineData(4, 0, 0, "", "1000", "3000", "8.000,82")>
     Public Sub Calcola_MostraIlPrezzoInEuroConLaData(settore As Integer, categoria As Integer, tipologia As Integer,
                                                      opzione As String, uno As String, due As String, prezzo As String)
         Scegli(settore, categoria, tipologia)
@@ -77,6 +78,22 @@ Public Class Form1Tests
 
         Assert.Equal("Prezzo di riferimento € " & prezzo & " - " & Date.Today.ToLongDateString(), Ctl(Of Label)("prnlistino").Text)
         If uno = "" Then Assert.Equal("0", Ctl(Of TextBox)("txtuno").Text)
+    End Sub
+
+    <Fact>
+    Public Sub SettoreForestale_ChiedeLeDueMisureECalcolaIlForwarder()
+        Ctl(Of ComboBox)("cmdscelta").SelectedItem = "Macchine forestali"
+        Ctl(Of ComboBox)("cmbPrimaselez").SelectedItem = "Forwarder"
+        Assert.False(Ctl(Of ComboBox)("cmbsecondascelta").Enabled)
+        Assert.Equal("Potenza kW", Ctl(Of Label)("Label1").Text)
+        Assert.Equal("Sbraccio massimo gru m", Ctl(Of Label)("Label2").Text)
+        Assert.True(Ctl(Of TextBox)("txtdue").Enabled)
+        Ctl(Of TextBox)("txtuno").Text = "100"
+        Ctl(Of TextBox)("txtdue").Text = "6"
+
+        Ctl(Of Button)("Plscalcola").PerformClick()
+
+        Assert.StartsWith("Prezzo di riferimento € 184.711,56 ", Ctl(Of Label)("prnlistino").Text)
     End Sub
 
     <Fact>
