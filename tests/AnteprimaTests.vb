@@ -10,8 +10,7 @@ Public Class AnteprimaTests
     Public Sub AnteprimaEStampa_MostraLaPaginaColModulo()
         Scegli(0, 0, 0)
         Ctl(Of RadioButton)("optstandard").PerformClick()
-        Ctl(Of TextBox)("txtuno").Text = "100"
-        Ctl(Of Button)("Plscalcola").PerformClick()
+        Calcola("100")
         Disegna()
         Dim pagina As Bitmap = Nothing
 

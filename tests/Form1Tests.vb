@@ -71,10 +71,7 @@ Public Class Form1Tests
                                                      opzione As String, uno As String, due As String, prezzo As String)
         Scegli(settore, categoria, tipologia)
         If opzione <> "" Then Ctl(Of RadioButton)(opzione).PerformClick()
-        Ctl(Of TextBox)("txtuno").Text = uno
-        Ctl(Of TextBox)("txtdue").Text = due
-
-        Ctl(Of Button)("Plscalcola").PerformClick()
+        Calcola(uno, due)
 
         Assert.Equal("Prezzo di riferimento € " & prezzo & " - " & Date.Today.ToLongDateString(), Ctl(Of Label)("prnlistino").Text)
         If uno = "" Then Assert.Equal("0", Ctl(Of TextBox)("txtuno").Text)
@@ -88,10 +85,7 @@ Public Class Form1Tests
         Assert.Equal("Potenza kW", Ctl(Of Label)("Label1").Text)
         Assert.Equal("Sbraccio massimo gru m", Ctl(Of Label)("Label2").Text)
         Assert.True(Ctl(Of TextBox)("txtdue").Enabled)
-        Ctl(Of TextBox)("txtuno").Text = "100"
-        Ctl(Of TextBox)("txtdue").Text = "6"
-
-        Ctl(Of Button)("Plscalcola").PerformClick()
+        Calcola("100", "6")
 
         Assert.StartsWith("Prezzo di riferimento € 184.711,56 ", Ctl(Of Label)("prnlistino").Text)
     End Sub
@@ -99,21 +93,16 @@ Public Class Form1Tests
     <Fact>
     Public Sub Calcola_FuoriIntervallo_AvvisaESvuotaLaCasella()
         Scegli(1, 0, 0)
-        Ctl(Of TextBox)("txtuno").Text = "100"
 
-        Assert.Equal({"Il valore imputato deve essere compreso tra 320kg e 4850kg"},
-                     Messaggi(Sub() Ctl(Of Button)("Plscalcola").PerformClick()))
+        Assert.Equal({"Il valore imputato deve essere compreso tra 320kg e 4850kg"}, Messaggi(Sub() Calcola("100")))
         Assert.Equal("", Ctl(Of TextBox)("txtuno").Text)
     End Sub
 
     <Fact>
     Public Sub Calcola_SecondaMisuraFuoriIntervallo_SvuotaSoloLaSeconda()
         Scegli(0, 1, 0)
-        Ctl(Of TextBox)("txtuno").Text = "100"
-        Ctl(Of TextBox)("txtdue").Text = "20000"
 
-        Assert.Equal({"Il valore imputato deveesere compreso tra 4260 e 16250 kg"},
-                     Messaggi(Sub() Ctl(Of Button)("Plscalcola").PerformClick()))
+        Assert.Equal({"Il valore imputato deveesere compreso tra 4260 e 16250 kg"}, Messaggi(Sub() Calcola("100", "20000")))
         Assert.Equal("100", Ctl(Of TextBox)("txtuno").Text)
         Assert.Equal("", Ctl(Of TextBox)("txtdue").Text)
     End Sub
@@ -124,8 +113,7 @@ Public Class Form1Tests
         Ctl(Of RadioButton)("optpowershift").PerformClick()
         Dim prezzi As New List(Of String)
         For Each potenza In {"193", "194"}
-            Ctl(Of TextBox)("txtuno").Text = potenza
-            Ctl(Of Button)("Plscalcola").PerformClick()
+            Calcola(potenza)
             prezzi.Add(Ctl(Of Label)("prnlistino").Text)
         Next
         Assert.StartsWith("Prezzo di riferimento € 145.116,06 ", prezzi(0))

@@ -35,6 +35,13 @@ Public MustInherit Class ModuloAperto
         If tipologia >= 0 Then Ctl(Of ComboBox)("cmbsecondascelta").SelectedIndex = tipologia
     End Sub
 
+    ''' <summary>Types the figures into txtuno and, when given, txtdue, then presses Calcola.</summary>
+    Protected Sub Calcola(uno As String, Optional due As String = Nothing)
+        Ctl(Of TextBox)("txtuno").Text = uno
+        If due IsNot Nothing Then Ctl(Of TextBox)("txtdue").Text = due
+        Ctl(Of Button)("Plscalcola").PerformClick()
+    End Sub
+
     ''' <summary>
     ''' Runs azione; every window that it opens is handed to rispondi, which must close it.
     ''' Returns those windows in the order they opened.

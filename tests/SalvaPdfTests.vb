@@ -33,9 +33,7 @@ Public Class SalvaPdfTests
     <Fact>
     Public Sub SalvaPdf_ScriveIlRisultatoEAggiungeLEstensione()
         Scegli(0, 1, 0)
-        Ctl(Of TextBox)("txtuno").Text = "100"
-        Ctl(Of TextBox)("txtdue").Text = "10000"
-        Ctl(Of Button)("Plscalcola").PerformClick()
+        Calcola("100", "10000")
 
         Salva("listino")
 
@@ -50,8 +48,7 @@ Public Class SalvaPdfTests
     Public Sub SalvaPdf_SecondaMisuraZero_LasciaLaRigaVuota()
         Scegli(0, 0, 0)
         Ctl(Of RadioButton)("optcvt").PerformClick()
-        Ctl(Of TextBox)("txtuno").Text = "100"
-        Ctl(Of Button)("Plscalcola").PerformClick()
+        Calcola("100")
 
         Salva("cvt.pdf")
 
