@@ -12,14 +12,14 @@ Partial Public Class Form1
     ''' its own range. A value out of range shows a message and clears the box that failed.
     ''' </summary>
     Private Sub plscalcola_Click(sender As Object, e As EventArgs) Handles Plscalcola.Click
-        ' Stays 0 when no branch matches or a range check fails. That zero still reaches the label
-        ' at the end.
+        ' Stays 0 when no branch matches or a range check fails. The label at the end shows that
+        ' zero only in the first case.
         Dim cheape As Double
         cheape = 0
         ' An empty box is set to "0" before any test because every comparison below converts the
         ' Text to Double, and converting an empty string throws InvalidCastException. Text that
-        ' still isn't a number throws at the first comparison it reaches. The "0" is written back
-        ' into the box, so the user sees it.
+        ' still isn't a number, such as "1,,2", gets a message and no price. The "0" is written
+        ' back into the box, so the user sees it.
         If txtuno.Text = "" Then
             txtuno.Text = "0"
         End If
@@ -27,6 +27,11 @@ Partial Public Class Form1
 
             txtdue.Text = "0"
 
+        End If
+        If Not IsNumeric(txtuno.Text) Or Not IsNumeric(txtdue.Text) Then
+            MessageBox.Show("Il valore imputato deve essere un numero")
+            prnlistino.Text = ""
+            Exit Sub
         End If
         ' cmdscelta picks the section (0 to 4), and cmbPrimaselez and cmbsecondascelta pick the
         ' formula inside it. An index with no matching branch, including -1 when nothing is
@@ -628,10 +633,9 @@ Partial Public Class Form1
                 End If
             ElseIf cmbPrimaselez.SelectedIndex = 4 And cmbsecondascelta.SelectedIndex = 2 Then
 
-                ' Both comparisons are strict, so exactly 2300 matches neither and takes the
-                ' message branch. There is no lower limit, so an empty box (turned into 0) prices
-                ' at 3205.
-                If txtuno.Text < 2300 Then
+                ' Exactly 2300 takes the first formula, so no number reaches the message branch.
+                ' There is no lower limit, so an empty box (turned into 0) prices at 3205.
+                If txtuno.Text <= 2300 Then
                     cheape = 13.2 * txtuno.Text + 3205
                 ElseIf txtuno.Text > 2300 Then
                     cheape = 21.47 * txtuno.Text - 19359.2
@@ -1555,9 +1559,13 @@ Partial Public Class Form1
         '*****************************************************************************************************************************************************
 
         stringa = String.Format("Prezzo di riferimento {0:C}", cheape)
-        ' Runs on every path, so any combination that left cheape at 0 is shown as a zero price,
-        ' followed by Label6's text.
-        prnlistino.Text = stringa + " - " + Label6.Text
+        ' Any combination that left cheape at 0 is shown as a zero price, followed by Label6's
+        ' text. A failed range check has emptied a box, and then the label is left empty.
+        If txtuno.Text = "" Or txtdue.Text = "" Then
+            prnlistino.Text = ""
+        Else
+            prnlistino.Text = stringa + " - " + Label6.Text
+        End If
     End Sub
 
 End Class

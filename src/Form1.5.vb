@@ -373,7 +373,7 @@ Partial Public Class Form1
         objGrafico.DrawString(txtuno.Text, objVerdana, XBrushes.Black, New XRect(297, 300, 298, 30), XStringFormat.Center)
 
         'IF TEXT2 == 0 NON PRODURRE NULLA 
-        If Val(txtdue.Text) = 0 Then
+        If Val(txtdue.Text.Replace(",", ".")) = 0 Then
             ' Drawing empty strings leaves the row blank. Every other row has a fixed position, so
             ' nothing below moves.
             objGrafico.DrawString("", objArial, XBrushes.White, New XRect(20, 350, 298, 30), XStringFormat.Center)
@@ -392,7 +392,7 @@ Partial Public Class Form1
         Dim saveExcel As New SaveFileDialog
         saveExcel.Title = "Salva in PdF"
         saveExcel.AddExtension = True 'estensione del file
-        saveExcel.Filter = "Salva in Pdf (*.pdf)|"
+        saveExcel.Filter = "Salva in Pdf (*.pdf)|*.pdf"
         ' The dialog result is not read. A cancelled dialog leaves FileName empty, and the test
         ' below then exits without saving.
         saveExcel.ShowDialog()
@@ -402,9 +402,9 @@ Partial Public Class Form1
         If nomefile = "" Then
             Exit Sub
         Else
-            ' The match is case-sensitive and needs no dot: "listino.PDF" becomes
-            ' "listino.PDF.pdf", while "listinopdf" is saved as it stands.
-            If nomefile.EndsWith("pdf") Then
+            ' The match is case-sensitive and needs the dot: "listino.PDF" becomes
+            ' "listino.PDF.pdf", and "listinopdf" becomes "listinopdf.pdf".
+            If nomefile.EndsWith(".pdf") Then
                 nomefile = saveExcel.FileName
             Else
                 nomefile = saveExcel.FileName + ".pdf"

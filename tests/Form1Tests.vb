@@ -96,6 +96,10 @@ Public Class Form1Tests
 
         Assert.Equal({"Il valore imputato deve essere compreso tra 320kg e 4850kg"}, Messaggi(Sub() Calcola("100")))
         Assert.Equal("", Ctl(Of TextBox)("txtuno").Text)
+
+        ' The keys let "1,,2" through, and that is no number.
+        Digita(Ctl(Of TextBox)("txtuno"), "1,,2")
+        Assert.Equal({"Il valore imputato deve essere un numero"}, Messaggi(Sub() Ctl(Of Button)("Plscalcola").PerformClick()))
     End Sub
 
     <Fact>
