@@ -14,8 +14,8 @@ Partial Public Class Form1
     Private Sub plscalcola_Click(sender As Object, e As EventArgs) Handles Plscalcola.Click
         ' Stays 0 when no branch matches or a range check fails. The label at the end shows that
         ' zero only in the first case.
-        Dim cheape As Double
-        cheape = 0
+        Dim prezzo As Double
+        prezzo = 0
         ' An empty box is set to "0" before any test because every comparison below converts the
         ' Text to Double, and converting an empty string throws InvalidCastException. Text that
         ' still isn't a number, such as "1,,2", gets a message and no price. The "0" is written
@@ -45,23 +45,23 @@ Partial Public Class Form1
                 ' for standard, and optcvt ignores them.
                 If optstandard.Checked = True And optcabina.Checked = True And txtuno.Text >= 48 And txtuno.Text <= 136 Then
                     'standard cabina
-                    cheape = 378.26 * txtuno.Text + 20247
+                    prezzo = 378.26 * txtuno.Text + 20247
                 ElseIf optstandard.Checked = True And optnocabina.Checked = True And txtuno.Text >= 35 And txtuno.Text <= 114 Then
                     'standard no cabina
-                    cheape = 361.51 * txtuno.Text + 18871
+                    prezzo = 361.51 * txtuno.Text + 18871
                 ElseIf optcvt.Checked = True And txtuno.Text >= 72 And txtuno.Text <= 620 Then
                     'cvt
-                    cheape = 799.17 * txtuno.Text + 18575
+                    prezzo = 799.17 * txtuno.Text + 18575
                 ElseIf optpowershift.Checked = True And txtuno.Text >= 194 And txtuno.Text <= 265 Then
                     ' Powershift has two formulas split at 193/194, and the higher range is tried
                     ' first. The order doesn't change the result because the ranges don't overlap.
                     ' 194 gives 1689.09 × 194 − 179082 = 148601.46, and 265 gives 268526.85. A
                     ' value between 193 and 194 fits neither, so the price stays 0.
-                    cheape = 1689.09 * txtuno.Text - 179082
+                    prezzo = 1689.09 * txtuno.Text - 179082
                 ElseIf optpowershift.Checked = True And txtuno.Text >= 72 And txtuno.Text <= 193 Then
                     ' 193 gives 776.42 × 193 − 4733 = 145116.06, so the price rises by about 3485
                     ' between 193 and 194.
-                    cheape = 776.42 * txtuno.Text - 4733
+                    prezzo = 776.42 * txtuno.Text - 4733
                 Else
 
                 End If
@@ -70,7 +70,7 @@ Partial Public Class Form1
                 ' Only optcvt is priced in this subcategory. Any other option leaves the price at
                 ' 0.
                 If optcvt.Checked = True And txtuno.Text >= 160 And txtuno.Text <= 517 Then
-                    cheape = 473.3 * txtuno.Text + 198341
+                    prezzo = 473.3 * txtuno.Text + 198341
                 End If
             ElseIf cmbPrimaselez.SelectedIndex = 0 And cmbsecondascelta.SelectedIndex = 2 Then
 
@@ -78,13 +78,13 @@ Partial Public Class Form1
                 ' optcvt is tried only when neither cab option matched.
                 If optcabina.Checked = True And txtuno.Text >= 72 And txtuno.Text <= 112 Then
                     'standard cabina
-                    cheape = 272.66 * txtuno.Text + 30496
+                    prezzo = 272.66 * txtuno.Text + 30496
                 ElseIf optnocabina.Checked = True And txtuno.Text >= 38 And txtuno.Text <= 107 Then
                     'standard no cabina
-                    cheape = 417.35 * txtuno.Text + 9993
+                    prezzo = 417.35 * txtuno.Text + 9993
                 ElseIf optcvt.Checked = True And txtuno.Text >= 68 And txtuno.Text <= 107 Then
                     ' cvt
-                    cheape = 435.88 * txtuno.Text + 56378
+                    prezzo = 435.88 * txtuno.Text + 56378
                 End If
             ElseIf cmbPrimaselez.SelectedIndex = 0 And cmbsecondascelta.SelectedIndex = 3 Then
                 ' This subcategory uses three separate If blocks, not one ElseIf chain. Every
@@ -95,11 +95,11 @@ Partial Public Class Form1
                     If txtuno.Text >= 48 And txtuno.Text <= 98 Then
                         ' Example: 60 gives 378.14 × 60 + 17544 = 40232.4. With cab, the same
                         ' input gives 48232.4.
-                        cheape = 378.14 * txtuno.Text + 17544
+                        prezzo = 378.14 * txtuno.Text + 17544
                     End If
                 ElseIf CBreversibile.Checked = True And optstandard.Checked = True And optcabina.Checked = True Then
                     If txtuno.Text >= 48 And txtuno.Text <= 98 Then
-                        cheape = 378.14 * txtuno.Text + 25544
+                        prezzo = 378.14 * txtuno.Text + 25544
                     End If
 
                 End If
@@ -107,11 +107,11 @@ Partial Public Class Form1
                 ' and uses a steeper slope.
                 If CBreversibile.Checked = False And optstandard.Checked = True And optnocabina.Checked = True Then
                     If txtuno.Text >= 20 And txtuno.Text <= 98 Then
-                        cheape = 480.97 * txtuno.Text + 1971
+                        prezzo = 480.97 * txtuno.Text + 1971
                     End If
                 ElseIf CBreversibile.Checked = False And optstandard.Checked = True And optcabina.Checked = True Then
                     If txtuno.Text >= 20 And txtuno.Text <= 98 Then
-                        cheape = 480.97 * txtuno.Text + 9971
+                        prezzo = 480.97 * txtuno.Text + 9971
                     End If
 
                 End If
@@ -119,9 +119,9 @@ Partial Public Class Form1
                 ' also matched, this price replaces it.
                 If optcvt.Checked = True Then
                     If optnocabina.Checked = True And txtuno.Text >= 38 And txtuno.Text <= 98 Then
-                        cheape = 675.65 * txtuno.Text + 1440
+                        prezzo = 675.65 * txtuno.Text + 1440
                     ElseIf optcabina.Checked = True And txtuno.Text >= 38 And txtuno.Text <= 98 Then
-                        cheape = 675.65 * txtuno.Text + 9440
+                        prezzo = 675.65 * txtuno.Text + 9440
                     End If
 
                 End If
@@ -129,11 +129,11 @@ Partial Public Class Form1
                 ' optgomma is tested first and wins whatever the cab options are. For optacciaio,
                 ' the cab version costs 13000 more than the no-cab one (31749 vs 18749).
                 If optgomma.Checked = True And txtuno.Text >= 310 And txtuno.Text <= 674 Then
-                    cheape = 461.48 * txtuno.Text + 224434
+                    prezzo = 461.48 * txtuno.Text + 224434
                 ElseIf optcabina.Checked = True And optacciaio.Checked = True And txtuno.Text >= 75 And txtuno.Text <= 133 Then
-                    cheape = 404.64 * txtuno.Text + 31749
+                    prezzo = 404.64 * txtuno.Text + 31749
                 ElseIf optnocabina.Checked = True And optacciaio.Checked = True And txtuno.Text >= 75 And txtuno.Text <= 133 Then
-                    cheape = 404.64 * txtuno.Text + 18749
+                    prezzo = 404.64 * txtuno.Text + 18749
                 End If
             ElseIf cmbPrimaselez.SelectedIndex = 1 And cmbsecondascelta.SelectedIndex = 0 Then
                 ' ***** RIPARTITORI *****
@@ -145,7 +145,7 @@ Partial Public Class Form1
                         ' Both values must be in range. txtuno is checked first, so when both are
                         ' out, only the txtuno message appears. Example: 100 and 10000 give 20186
                         ' + 75800 + 31971 = 127957.
-                        cheape = 201.86 * txtuno.Text + 7.58 * txtdue.Text + 31971
+                        prezzo = 201.86 * txtuno.Text + 7.58 * txtdue.Text + 31971
 
                     Else
                         ' Only txtdue is cleared, so the txtuno value stays for the next attempt.
@@ -168,38 +168,38 @@ Partial Public Class Form1
 
                 If optfissa.Checked = True And txtuno.Text >= 167 And txtuno.Text <= 790 Then
                     ' 167 gives 840.54 × 167 + 25945 = 166315.18.
-                    cheape = 840.54 * txtuno.Text + 25945
+                    prezzo = 840.54 * txtuno.Text + 25945
                 ElseIf optautolivellante.Checked = True And txtuno.Text >= 258 And txtuno.Text <= 381 Then
-                    cheape = 915.2 * txtuno.Text + 9110
+                    prezzo = 915.2 * txtuno.Text + 9110
                 End If
 
             ElseIf cmbPrimaselez.SelectedIndex = 2 And cmbsecondascelta.SelectedIndex = 1 Then
                 ' Each crop option has its own input scale: 4 to 12 and 3.7 to 10.7 for the first
                 ' two, 1200 to 2500 for optgirasole. 4 gives 6687.9 × 4 + 3404 = 30155.6.
                 If optmais.Checked = True And txtuno.Text >= 4 And txtuno.Text <= 12 Then
-                    cheape = 6687.9 * txtuno.Text + 3404
+                    prezzo = 6687.9 * txtuno.Text + 3404
                 ElseIf optfrumento.Checked = True And txtuno.Text >= 3.7 And txtuno.Text <= 10.7 Then
                     ' The negative constant is outweighed at the minimum: 3.7 gives 19483.09 − 943
                     ' = 18540.09.
-                    cheape = 5265.7 * txtuno.Text - 943
+                    prezzo = 5265.7 * txtuno.Text - 943
                 ElseIf optgirasole.Checked = True And txtuno.Text >= 1200 And txtuno.Text <= 2500 Then
                     ' 1200 gives 17.12 × 1200 − 1639 = 18905.
-                    cheape = 17.12 * txtuno.Text - 1639
+                    prezzo = 17.12 * txtuno.Text - 1639
                 End If
             ElseIf cmbPrimaselez.SelectedIndex = 3 And cmbsecondascelta.SelectedIndex = 0 Then
 
                 If optsemoventi.Checked = True And txtuno.Text >= 60 And txtuno.Text <= 175 Then
-                    cheape = 996.21 * txtuno.Text + 63437
+                    prezzo = 996.21 * txtuno.Text + 63437
                 ElseIf opttrainate.Checked = True And txtuno.Text >= 450 And txtuno.Text <= 5200 Then
                     ' The second option works on a far larger scale than the first. 450 gives
                     ' 10.142 × 450 + 81431 = 85994.9.
-                    cheape = 10.142 * txtuno.Text + 81431
+                    prezzo = 10.142 * txtuno.Text + 81431
                 End If
             ElseIf cmbPrimaselez.SelectedIndex = 4 And cmbsecondascelta.SelectedIndex = 0 Then
 
                 If txtuno.Text >= 408 And txtuno.Text <= 1156 Then
                     ' 408 gives 414.61 × 408 + 193957 = 363117.88.
-                    cheape = 414.61 * txtuno.Text + 193957
+                    prezzo = 414.61 * txtuno.Text + 193957
                 End If
             End If
         ElseIf cmdscelta.SelectedIndex = 1 Then
@@ -213,7 +213,7 @@ Partial Public Class Form1
                 ' Out of range clears only txtuno. On the next click the empty box becomes "0",
                 ' fails again and repeats the message until a valid value is typed.
                 If txtuno.Text >= 320 And txtuno.Text <= 4850 Then
-                    cheape = 11.48 * txtuno.Text + 216
+                    prezzo = 11.48 * txtuno.Text + 216
                 Else
                     MessageBox.Show("Il valore imputato deve essere compreso tra 320kg e 4850kg")
                     txtuno.Text = ""
@@ -221,7 +221,7 @@ Partial Public Class Form1
 
             ElseIf cmbPrimaselez.SelectedIndex = 0 And cmbsecondascelta.SelectedIndex = 1 Then
                 If txtuno.Text >= 450 And txtuno.Text <= 5500 Then
-                    cheape = 14.32 * txtuno.Text + 1502
+                    prezzo = 14.32 * txtuno.Text + 1502
                 Else
                     MessageBox.Show("Il valore imputato deve essere compreso tra 450kg e 5500kg")
                     txtuno.Text = ""
@@ -231,7 +231,7 @@ Partial Public Class Form1
                     ' No constant term, so the price is proportional to the input: 950 gives
                     ' 9846.75. The same holds for the other entries in this group that have no
                     ' constant.
-                    cheape = 10.365 * txtuno.Text
+                    prezzo = 10.365 * txtuno.Text
 
                 Else
                     MessageBox.Show("Il valore imputato deve essere compreso tra 950 kg e 3000kg")
@@ -239,7 +239,7 @@ Partial Public Class Form1
                 End If
             ElseIf cmbPrimaselez.SelectedIndex = 0 And cmbsecondascelta.SelectedIndex = 3 Then
                 If txtuno.Text >= 160 And txtuno.Text <= 1800 Then
-                    cheape = 10.052 * txtuno.Text + 455
+                    prezzo = 10.052 * txtuno.Text + 455
                 Else
                     MessageBox.Show("Il valore imputato deve essere compreso tra 160 kg e 1800kg")
                     txtuno.Text = ""
@@ -248,7 +248,7 @@ Partial Public Class Form1
                 If txtuno.Text >= 950 And txtuno.Text <= 5500 Then
                     ' The negative constant is outweighed at the minimum: 950 gives 12822.15 −
                     ' 4256 = 8566.15.
-                    cheape = 13.497 * txtuno.Text - 4256
+                    prezzo = 13.497 * txtuno.Text - 4256
                 Else
                     MessageBox.Show("Il valore imputato deve essere compreso tra 950 kg e 5500kg")
                     txtuno.Text = ""
@@ -256,21 +256,21 @@ Partial Public Class Form1
             ElseIf cmbPrimaselez.SelectedIndex = 0 And cmbsecondascelta.SelectedIndex = 5 Then
                 If txtuno.Text >= 520 And txtuno.Text <= 9600 Then
                     ' 520 gives 4105.30 − 356 = 3749.30.
-                    cheape = 7.8948 * txtuno.Text - 356
+                    prezzo = 7.8948 * txtuno.Text - 356
                 Else
                     MessageBox.Show("Il valore imputato deve essere compreso tra 520 kg e 9600kg")
                     txtuno.Text = ""
                 End If
             ElseIf cmbPrimaselez.SelectedIndex = 0 And cmbsecondascelta.SelectedIndex = 6 Then
                 If txtuno.Text >= 570 And txtuno.Text <= 11200 Then
-                    cheape = 10.707 * txtuno.Text + 1705
+                    prezzo = 10.707 * txtuno.Text + 1705
                 Else
                     MessageBox.Show("Il valore imputato deve essere compreso tra 570 kg e 11200kg")
                     txtuno.Text = ""
                 End If
             ElseIf cmbPrimaselez.SelectedIndex = 0 And cmbsecondascelta.SelectedIndex = 7 Then
                 If txtuno.Text >= 205 And txtuno.Text <= 6026 Then
-                    cheape = 10.632 * txtuno.Text
+                    prezzo = 10.632 * txtuno.Text
                 Else
 
                     MessageBox.Show("Il valore imputato deve essere compreso tra 205 kg e 6026kg")
@@ -281,49 +281,49 @@ Partial Public Class Form1
             ElseIf cmbPrimaselez.SelectedIndex = 0 And cmbsecondascelta.SelectedIndex = 8 Then
                 If txtuno.Text >= 2 And txtuno.Text <= 12 Then
                     ' 2 gives 2701.6 − 588 = 2113.6.
-                    cheape = 1350.8 * txtuno.Text - 588
+                    prezzo = 1350.8 * txtuno.Text - 588
                 Else
                     MessageBox.Show("Il valore imputato deve essere compreso tra 2m e 12m")
                     txtuno.Text = ""
                 End If
             ElseIf cmbPrimaselez.SelectedIndex = 0 And cmbsecondascelta.SelectedIndex = 9 Then
                 If txtuno.Text >= 60 And txtuno.Text <= 9140 Then
-                    cheape = 9.739 * txtuno.Text
+                    prezzo = 9.739 * txtuno.Text
                 Else
                     MessageBox.Show("Il valore imputato deve essere compreso tra 60 kg e 9140kg")
                     txtuno.Text = ""
                 End If
             ElseIf cmbPrimaselez.SelectedIndex = 0 And cmbsecondascelta.SelectedIndex = 10 Then
                 If txtuno.Text >= 2000 And txtuno.Text <= 8800 Then
-                    cheape = 7.3872 * txtuno.Text + 5731
+                    prezzo = 7.3872 * txtuno.Text + 5731
                 Else
                     MessageBox.Show("Il valore imputato deve essere compreso tra 2000 kg e 8800kg")
                     txtuno.Text = ""
                 End If
             ElseIf cmbPrimaselez.SelectedIndex = 0 And cmbsecondascelta.SelectedIndex = 11 Then
                 If txtuno.Text >= 4400 And txtuno.Text <= 9700 Then
-                    cheape = 10.356 * txtuno.Text + 13006
+                    prezzo = 10.356 * txtuno.Text + 13006
                 Else
                     MessageBox.Show("Il valore imputato deve essere compreso tra 4400 kg e 9700kg")
                     txtuno.Text = ""
                 End If
             ElseIf cmbPrimaselez.SelectedIndex = 0 And cmbsecondascelta.SelectedIndex = 12 Then
                 If txtuno.Text >= 180 And txtuno.Text <= 4600 Then
-                    cheape = 11.699 * txtuno.Text
+                    prezzo = 11.699 * txtuno.Text
                 Else
                     MessageBox.Show("Il valore imputato deve essere compreso tra 180 kg e 4600kg")
                     txtuno.Text = ""
                 End If
             ElseIf cmbPrimaselez.SelectedIndex = 0 And cmbsecondascelta.SelectedIndex = 13 Then
                 If txtuno.Text >= 1180 And txtuno.Text <= 3900 Then
-                    cheape = 11.96 * txtuno.Text + 2043
+                    prezzo = 11.96 * txtuno.Text + 2043
                 Else
                     MessageBox.Show("Il valore imputato deve essere compreso tra 1180 kg e 3900kg")
                     txtuno.Text = ""
                 End If
             ElseIf cmbPrimaselez.SelectedIndex = 0 And cmbsecondascelta.SelectedIndex = 14 Then
                 If txtuno.Text >= 90 And txtuno.Text <= 4490 Then
-                    cheape = 12.332 * txtuno.Text
+                    prezzo = 12.332 * txtuno.Text
                 Else
                     MessageBox.Show("Il valore imputato deve essere compreso tra 90 kg e 4490kg")
                     txtuno.Text = ""
@@ -340,7 +340,7 @@ Partial Public Class Form1
                 If txtuno.Text >= 1.94 And txtuno.Text <= 4 Then
                     ' Fractional bounds such as 1.94 are compared as numbers, so input like "1,94"
                     ' only matches when the culture uses a comma decimal separator.
-                    cheape = 3651.9 * txtuno.Text + 1207
+                    prezzo = 3651.9 * txtuno.Text + 1207
 
                 Else
                     MessageBox.Show("Il valore imputato deve essere compreso tra 1,94m e 4m")
@@ -348,14 +348,14 @@ Partial Public Class Form1
                 End If
             ElseIf cmbPrimaselez.SelectedIndex = 1 And cmbsecondascelta.SelectedIndex = 1 Then
                 If txtuno.Text >= 3 And txtuno.Text <= 7 Then
-                    cheape = 5547.3 * txtuno.Text + 1368
+                    prezzo = 5547.3 * txtuno.Text + 1368
                 Else
                     MessageBox.Show("Il valore imputato deve essere compreso tra 3m e 7m")
                     txtuno.Text = ""
                 End If
             ElseIf cmbPrimaselez.SelectedIndex = 1 And cmbsecondascelta.SelectedIndex = 2 Then
                 If txtuno.Text >= 4 And txtuno.Text <= 6 Then
-                    cheape = 4068 * txtuno.Text + 19961
+                    prezzo = 4068 * txtuno.Text + 19961
                 Else
                     MessageBox.Show("Il valore imputato deve essere compreso tra 4m e 6m")
                     txtuno.Text = ""
@@ -366,7 +366,7 @@ Partial Public Class Form1
                     If txtdue.Text >= 15 And txtdue.Text <= 1800 Then
                         ' txtdue carries the 29.47 coefficient and txtuno the 16.52 one. 1000 and
                         ' 100 give 16520 + 2947 + 2509 = 21976.
-                        cheape = 29.47 * txtdue.Text + 16.52 * txtuno.Text + 2509
+                        prezzo = 29.47 * txtdue.Text + 16.52 * txtuno.Text + 2509
                     Else
                         MessageBox.Show("Il valore imputato deve essere compreso tra 15 e 1800 lt.")
                         txtdue.Text = ""
@@ -378,7 +378,7 @@ Partial Public Class Form1
             ElseIf cmbPrimaselez.SelectedIndex = 1 And cmbsecondascelta.SelectedIndex = 4 Then
 
                 If txtuno.Text >= 520 And txtuno.Text <= 11660 Then
-                    cheape = 16.51 * txtuno.Text + 14248
+                    prezzo = 16.51 * txtuno.Text + 14248
                 Else
                     MessageBox.Show("Il valore imputato deve essere compreso tra 520 e 11660kg")
                     txtuno.Text = ""
@@ -389,21 +389,21 @@ Partial Public Class Form1
                 ' "0") is rejected here. The fixed-price entries further down that start at 0
                 ' accept it.
                 If txtuno.Text >= 1 And txtuno.Text <= 999999999 Then
-                    cheape = 20015
+                    prezzo = 20015
                 Else
                     MessageBox.Show("Il valore imputato deve essere compreso tra prezzo fisso")
                     txtuno.Text = ""
                 End If
             ElseIf cmbPrimaselez.SelectedIndex = 1 And cmbsecondascelta.SelectedIndex = 6 Then
                 If txtuno.Text >= 2.6 And txtuno.Text <= 6 Then
-                    cheape = 7650.3 * txtuno.Text + 3271
+                    prezzo = 7650.3 * txtuno.Text + 3271
                 Else
                     MessageBox.Show("Il valore imputato deve essere compreso tra 2,6m e 6m")
                     txtuno.Text = ""
                 End If
             ElseIf cmbPrimaselez.SelectedIndex = 1 And cmbsecondascelta.SelectedIndex = 7 Then
                 If txtuno.Text >= 1.2 And txtuno.Text <= 7 Then
-                    cheape = 16700 * txtuno.Text + 3207
+                    prezzo = 16700 * txtuno.Text + 3207
                 Else
                     MessageBox.Show("Il valore imputato deve essere compreso tra 1,2m e 7m")
                     txtuno.Text = ""
@@ -416,14 +416,14 @@ Partial Public Class Form1
                 ' ------------------------semine------------------------
 
                 If txtuno.Text >= 250 And txtuno.Text <= 2500 Then
-                    cheape = 2.0376 * txtuno.Text + 4067
+                    prezzo = 2.0376 * txtuno.Text + 4067
                 Else
                     MessageBox.Show("Il valore imputato deve essere compreso tra 250 e 2500 L")
                     txtuno.Text = ""
                 End If
             ElseIf cmbPrimaselez.SelectedIndex = 2 And cmbsecondascelta.SelectedIndex = 1 Then
                 If txtuno.Text >= 500 And txtuno.Text <= 3450 Then
-                    cheape = 2.1689 * txtuno.Text + 3336
+                    prezzo = 2.1689 * txtuno.Text + 3336
 
                 Else
                     MessageBox.Show("Il valore imputato deve essere compreso tra 500 e 3450 L")
@@ -432,14 +432,14 @@ Partial Public Class Form1
             ElseIf cmbPrimaselez.SelectedIndex = 2 And cmbsecondascelta.SelectedIndex = 2 Then
 
                 If txtuno.Text >= 590 And txtuno.Text <= 5000 Then
-                    cheape = 3.2005 * txtuno.Text + 11848
+                    prezzo = 3.2005 * txtuno.Text + 11848
                 Else
                     MessageBox.Show("Il valore imputato deve essere compreso tra 590 e 5000 L")
                     txtuno.Text = ""
                 End If
             ElseIf cmbPrimaselez.SelectedIndex = 2 And cmbsecondascelta.SelectedIndex = 3 Then
                 If txtuno.Text >= 2.1 And txtuno.Text <= 14 Then
-                    cheape = 1296.6 * txtuno.Text + 4426
+                    prezzo = 1296.6 * txtuno.Text + 4426
                 Else
                     MessageBox.Show("Il valore imputato deve essere compreso tra 2,1 e 14 m3")
                     txtuno.Text = ""
@@ -448,56 +448,56 @@ Partial Public Class Form1
                 If txtuno.Text >= 9 And txtuno.Text <= 30 Then
                     ' The constant is large and negative. 9 gives 34242.3 − 20185 = 14057.3, and
                     ' the minimum of 9 keeps the result positive.
-                    cheape = 3804.7 * txtuno.Text - 20185
+                    prezzo = 3804.7 * txtuno.Text - 20185
                 Else
                     MessageBox.Show("Il valore imputato deve essere compreso tra 9 e 30 m3")
                     txtuno.Text = ""
                 End If
             ElseIf cmbPrimaselez.SelectedIndex = 2 And cmbsecondascelta.SelectedIndex = 5 Then
                 If txtuno.Text >= 3 And txtuno.Text <= 12.9 Then
-                    cheape = 1623.6 * txtuno.Text + 4207
+                    prezzo = 1623.6 * txtuno.Text + 4207
                 Else
                     MessageBox.Show("Il valore imputato deve essere compreso tra 3 e 12,9 m3")
                     txtuno.Text = ""
                 End If
             ElseIf cmbPrimaselez.SelectedIndex = 2 And cmbsecondascelta.SelectedIndex = 6 Then
                 If txtuno.Text >= 1790 And txtuno.Text <= 8000 Then
-                    cheape = 1.7767 * txtuno.Text + 3670
+                    prezzo = 1.7767 * txtuno.Text + 3670
                 Else
                     MessageBox.Show("Il valore imputato deve essere compreso tra 1790 e 8000 L")
                     txtuno.Text = ""
                 End If
             ElseIf cmbPrimaselez.SelectedIndex = 2 And cmbsecondascelta.SelectedIndex = 7 Then
                 If txtuno.Text >= 2050 And txtuno.Text <= 12500 Then
-                    cheape = 2.2274 * txtuno.Text + 5329
+                    prezzo = 2.2274 * txtuno.Text + 5329
                 Else
                     MessageBox.Show("Il valore imputato deve essere compreso tra 2050 e 12500 L")
                     txtuno.Text = ""
                 End If
             ElseIf cmbPrimaselez.SelectedIndex = 2 And cmbsecondascelta.SelectedIndex = 8 Then
                 If txtuno.Text >= 5840 And txtuno.Text <= 20150 Then
-                    cheape = 2.2203 * txtuno.Text + 10666
+                    prezzo = 2.2203 * txtuno.Text + 10666
                 Else
                     MessageBox.Show("Il valore imputato deve essere compreso tra 5840 e 20150 L")
                     txtuno.Text = ""
                 End If
             ElseIf cmbPrimaselez.SelectedIndex = 2 And cmbsecondascelta.SelectedIndex = 9 Then
                 If txtuno.Text >= 5840 And txtuno.Text <= 20150 Then
-                    cheape = 2.3553 * txtuno.Text + 14075
+                    prezzo = 2.3553 * txtuno.Text + 14075
                 Else
                     MessageBox.Show("Il valore imputato deve essere compreso tra 5840 e 20150 L")
                     txtuno.Text = ""
                 End If
             ElseIf cmbPrimaselez.SelectedIndex = 2 And cmbsecondascelta.SelectedIndex = 10 Then
                 If txtuno.Text >= 5840 And txtuno.Text <= 37000 Then
-                    cheape = 2.9492 * txtuno.Text + 2798
+                    prezzo = 2.9492 * txtuno.Text + 2798
                 Else
                     MessageBox.Show("Il valore imputato deve essere compreso tra 5840 e 37000 L")
                     txtuno.Text = ""
                 End If
             ElseIf cmbPrimaselez.SelectedIndex = 2 And cmbsecondascelta.SelectedIndex = 11 Then
                 If txtuno.Text >= 5840 And txtuno.Text <= 37000 Then
-                    cheape = 3.2182 * txtuno.Text + 2932
+                    prezzo = 3.2182 * txtuno.Text + 2932
                 Else
                     MessageBox.Show("Il valore imputato deve essere compreso tra 5840 e 37000 L")
                     txtuno.Text = ""
@@ -512,7 +512,7 @@ Partial Public Class Form1
                 'semovente stalla
                 If txtuno.Text >= 200 And txtuno.Text <= 4000 Then
                     ' 200 gives 2432.2 − 1537 = 895.2.
-                    cheape = 12.161 * txtuno.Text - 1537
+                    prezzo = 12.161 * txtuno.Text - 1537
                 Else
                     MessageBox.Show("Il valore imputato deve essere compreso tra 200 e 4000 L")
                     txtuno.Text = ""
@@ -522,7 +522,7 @@ Partial Public Class Form1
                 If txtuno.Text >= 800 And txtuno.Text <= 6600 Then
                     ' This entry and the next two share the 17.291 slope and differ only in the
                     ' constant: 24000 here, 20000 and 28000 in the other two.
-                    cheape = 17.291 * txtuno.Text + 24000
+                    prezzo = 17.291 * txtuno.Text + 24000
                 Else
                     MessageBox.Show("Il valore imputato deve essere compreso tra 800 e 6600 L")
                     txtuno.Text = ""
@@ -530,7 +530,7 @@ Partial Public Class Form1
             ElseIf cmbPrimaselez.SelectedIndex = 3 And cmbsecondascelta.SelectedIndex = 2 Then
 
                 If txtuno.Text >= 800 And txtuno.Text <= 4000 Then
-                    cheape = 17.291 * txtuno.Text + 20000
+                    prezzo = 17.291 * txtuno.Text + 20000
                 Else
                     MessageBox.Show("Il valore imputato deve essere compreso tra 800 e 4000 L")
                     txtuno.Text = ""
@@ -538,7 +538,7 @@ Partial Public Class Form1
             ElseIf cmbPrimaselez.SelectedIndex = 3 And cmbsecondascelta.SelectedIndex = 3 Then
 
                 If txtuno.Text >= 800 And txtuno.Text <= 6600 Then
-                    cheape = 17.291 * txtuno.Text + 28000
+                    prezzo = 17.291 * txtuno.Text + 28000
                 Else
                     MessageBox.Show("Il valore imputato deve essere compreso tra 800 e 6600 L")
                     txtuno.Text = ""
@@ -548,7 +548,7 @@ Partial Public Class Form1
                 If txtuno.Text >= 83 And txtuno.Text <= 221 Then
                     If txtdue.Text >= 1500 And txtdue.Text <= 6600 Then
                         ' Example: 100 and 3000 give 83238 + 24510 + 52640 = 160388.
-                        cheape = 832.38 * txtuno.Text + 8.17 * txtdue.Text + 52640
+                        prezzo = 832.38 * txtuno.Text + 8.17 * txtdue.Text + 52640
 
                     Else
                         MessageBox.Show("Il valore imputato deve essere compreso tra 1500 e 6600 L")
@@ -562,7 +562,7 @@ Partial Public Class Form1
             ElseIf cmbPrimaselez.SelectedIndex = 3 And cmbsecondascelta.SelectedIndex = 5 Then
 
                 If txtuno.Text >= 300 And txtuno.Text <= 4000 Then
-                    cheape = 4.21 * txtuno.Text + 3549
+                    prezzo = 4.21 * txtuno.Text + 3549
                 Else
                     MessageBox.Show("Il valore imputato deve essere compreso tra 300 e 4000 L")
                     txtuno.Text = ""
@@ -572,7 +572,7 @@ Partial Public Class Form1
                 If txtuno.Text >= 300 And txtuno.Text <= 4000 Then
                     ' This entry and the next share the 5.935 slope. The next one costs exactly
                     ' 7000 more for the same input.
-                    cheape = 5.935 * txtuno.Text + 5520
+                    prezzo = 5.935 * txtuno.Text + 5520
                 Else
                     MessageBox.Show("Il valore imputato deve essere compreso tra 300 e 4000 L")
                     txtuno.Text = ""
@@ -580,7 +580,7 @@ Partial Public Class Form1
             ElseIf cmbPrimaselez.SelectedIndex = 3 And cmbsecondascelta.SelectedIndex = 7 Then
 
                 If txtuno.Text >= 300 And txtuno.Text <= 4000 Then
-                    cheape = 5.935 * txtuno.Text + 12520
+                    prezzo = 5.935 * txtuno.Text + 12520
                 Else
                     MessageBox.Show("Il valore imputato deve essere compreso tra 300 e 4000 L")
                     txtuno.Text = ""
@@ -592,7 +592,7 @@ Partial Public Class Form1
                 If txtdue.Text >= 1 And txtdue.Text <= 8 Then
                     If txtuno.Text >= 300 And txtuno.Text <= 3200 Then
                         ' Example: 1000 and 4 give 15881.61 + 7483.8 + 24160.44 = 47525.85.
-                        cheape = 15881.61 + 7.4838 * txtuno.Text + 6040.11 * txtdue.Text
+                        prezzo = 15881.61 + 7.4838 * txtuno.Text + 6040.11 * txtdue.Text
                     Else
                         MessageBox.Show("Il valore imputato deve essere compreso tra 300 e 3200 dm3")
                         txtuno.Text = ""
@@ -604,14 +604,14 @@ Partial Public Class Form1
             ElseIf cmbPrimaselez.SelectedIndex = 3 And cmbsecondascelta.SelectedIndex = 9 Then
 
                 If txtuno.Text >= 50 And txtuno.Text <= 500 Then
-                    cheape = 15.16 * txtuno.Text + 962
+                    prezzo = 15.16 * txtuno.Text + 962
                 Else
                     MessageBox.Show("Il valore imputato deve essere compreso tra 50kg e 500kg")
                     txtuno.Text = ""
                 End If
             ElseIf cmbPrimaselez.SelectedIndex = 4 And cmbsecondascelta.SelectedIndex = 0 Then
                 If txtuno.Text >= 1.5 And txtuno.Text <= 2.5 Then
-                    cheape = 618.75 * txtuno.Text + 1840
+                    prezzo = 618.75 * txtuno.Text + 1840
                 Else
                     MessageBox.Show("Il valore imputato deve essere compreso tra 1,5 e 2,5m")
                     txtuno.Text = ""
@@ -622,11 +622,11 @@ Partial Public Class Form1
                 ' two: 1350 gives 21403.75, 1351 gives 21550.36 and 1450 gives 36139. Only inputs
                 ' below 190, or fractions between 1350 and 1351, reach the message.
                 If txtuno.Text >= 190 And txtuno.Text <= 1350 Then
-                    cheape = 15.765 * txtuno.Text + 121
+                    prezzo = 15.765 * txtuno.Text + 121
                 ElseIf txtuno.Text >= 1351 And txtuno.Text <= 1450 Then
-                    cheape = 147.36 * txtuno.Text - 177533
+                    prezzo = 147.36 * txtuno.Text - 177533
                 ElseIf txtuno.Text > 1450 Then
-                    cheape = 36150
+                    prezzo = 36150
                 Else
                     MessageBox.Show("Il valore imputato deve essere compreso tra 190kg e 7000kg")
                     txtuno.Text = ""
@@ -636,9 +636,9 @@ Partial Public Class Form1
                 ' Exactly 2300 takes the first formula, so no number reaches the message branch.
                 ' There is no lower limit, so an empty box (turned into 0) prices at 3205.
                 If txtuno.Text <= 2300 Then
-                    cheape = 13.2 * txtuno.Text + 3205
+                    prezzo = 13.2 * txtuno.Text + 3205
                 ElseIf txtuno.Text > 2300 Then
-                    cheape = 21.47 * txtuno.Text - 19359.2
+                    prezzo = 21.47 * txtuno.Text - 19359.2
                 Else
                     MessageBox.Show("Il valore imputato deve essere compreso tra !")
                     txtuno.Text = ""
@@ -646,7 +646,7 @@ Partial Public Class Form1
             ElseIf cmbPrimaselez.SelectedIndex = 4 And cmbsecondascelta.SelectedIndex = 3 Then
 
                 If txtuno.Text >= 300 And txtuno.Text <= 6300 Then
-                    cheape = 12.32 * txtuno.Text + 940
+                    prezzo = 12.32 * txtuno.Text + 940
                 Else
                     MessageBox.Show("Il valore imputato deve essere compreso tra 300kg e 6300kg")
                     txtuno.Text = ""
@@ -655,7 +655,7 @@ Partial Public Class Form1
 
                 If txtuno.Text >= 1600 And txtuno.Text <= 13300 Then
                     ' 1600 gives 19884.8 − 135 = 19749.8.
-                    cheape = 12.428 * txtuno.Text - 135
+                    prezzo = 12.428 * txtuno.Text - 135
                 Else
                     MessageBox.Show("Il valore imputato deve essere compreso tra 1600kg e 13300kg")
                     txtuno.Text = ""
@@ -664,7 +664,7 @@ Partial Public Class Form1
 
                 If txtuno.Text >= 1700 And txtuno.Text <= 15400 Then
                     ' 1700 gives 33877.6 − 22542 = 11335.6.
-                    cheape = 19.928 * txtuno.Text - 22542
+                    prezzo = 19.928 * txtuno.Text - 22542
                 Else
                     MessageBox.Show("Il valore imputato deve essere compreso tra 1700kg e 15400kg")
                     txtuno.Text = ""
@@ -674,9 +674,9 @@ Partial Public Class Form1
                 ' Flat 12084 up to 1032, then linear. 1033 gives 13.788 × 1033 − 2154 = 12089, so
                 ' the step between the pieces is about 5.
                 If txtuno.Text >= 400 And txtuno.Text <= 1032 Then
-                    cheape = 12084
+                    prezzo = 12084
                 ElseIf txtuno.Text >= 1033 And txtuno.Text <= 7000 Then
-                    cheape = 13.788 * txtuno.Text - 2154
+                    prezzo = 13.788 * txtuno.Text - 2154
 
                 Else
                     MessageBox.Show("Il valore imputato deve essere compreso tra 400 e 7000kg")
@@ -686,7 +686,7 @@ Partial Public Class Form1
 
                 If txtuno.Text >= 50 And txtuno.Text <= 150 Then
                     ' Fixed price. The range only gates it.
-                    cheape = 3360
+                    prezzo = 3360
                 Else
                     MessageBox.Show("Il valore imputato deve essere compreso tra 50 e 150kg")
                     txtuno.Text = ""
@@ -695,9 +695,9 @@ Partial Public Class Form1
 
                 ' Linear up to 599, then flat. 599 gives 12889.2, close to the 12900 flat price.
                 If txtuno.Text >= 150 And txtuno.Text <= 599 Then
-                    cheape = 21.224 * txtuno.Text + 176
+                    prezzo = 21.224 * txtuno.Text + 176
                 ElseIf txtuno.Text >= 600 And txtuno.Text <= 1000 Then
-                    cheape = 12900
+                    prezzo = 12900
                 Else
                     MessageBox.Show("Il valore imputato deve essere compreso tra 150kg e 1000kg")
                     txtuno.Text = ""
@@ -709,34 +709,34 @@ Partial Public Class Form1
                 ' boundaries are whole numbers, so a fraction between two pieces, such as 599.5,
                 ' reaches the message.
                 If txtuno.Text >= 150 And txtuno.Text <= 599 Then
-                    cheape = 30.904 * txtuno.Text - 1275
+                    prezzo = 30.904 * txtuno.Text - 1275
                 ElseIf txtuno.Text >= 600 And txtuno.Text <= 1500 Then
-                    cheape = 17300
+                    prezzo = 17300
                 ElseIf txtuno.Text >= 1501 And txtuno.Text <= 1600 Then
-                    cheape = 35.6 * txtuno.Text - 36133
+                    prezzo = 35.6 * txtuno.Text - 36133
                 ElseIf txtuno.Text >= 1601 And txtuno.Text <= 2200 Then
-                    cheape = 20850
+                    prezzo = 20850
                 Else
                     MessageBox.Show("Il valore imputato deve essere compreso tra 150kg e 2200kg")
                     txtuno.Text = ""
                 End If
             ElseIf cmbPrimaselez.SelectedIndex = 5 And cmbsecondascelta.SelectedIndex = 0 Then
                 If txtuno.Text >= 10 And txtuno.Text <= 40 Then
-                    cheape = 4138.3 * txtuno.Text + 98926
+                    prezzo = 4138.3 * txtuno.Text + 98926
                 Else
                     MessageBox.Show("Il valore imputato deve essere compreso tra 10 m3 e 40 m3")
                     txtuno.Text = ""
                 End If
             ElseIf cmbPrimaselez.SelectedIndex = 5 And cmbsecondascelta.SelectedIndex = 1 Then
                 If txtuno.Text >= 120 And txtuno.Text <= 252 Then
-                    cheape = 654.73 * txtuno.Text + 53046
+                    prezzo = 654.73 * txtuno.Text + 53046
                 Else
                     MessageBox.Show("Il valore imputato deve essere compreso tra 120 e 252 CV")
                     txtuno.Text = ""
                 End If
             ElseIf cmbPrimaselez.SelectedIndex = 5 And cmbsecondascelta.SelectedIndex = 2 Then
                 If txtuno.Text >= 11 And txtuno.Text <= 31 Then
-                    cheape = 6452.3 * txtuno.Text + 65340
+                    prezzo = 6452.3 * txtuno.Text + 65340
                 Else
                     MessageBox.Show("Il valore imputato deve essere compreso tra 11 m3 e 31 m3")
                     txtuno.Text = ""
@@ -747,7 +747,7 @@ Partial Public Class Form1
                 If txtuno.Text >= 3.5 And txtuno.Text <= 46 Then
                     ' This entry and the next share the 1902.5 slope. The next one costs exactly
                     ' 7250 more for the same input.
-                    cheape = 1902.5 * txtuno.Text + 7337
+                    prezzo = 1902.5 * txtuno.Text + 7337
                 Else
                     MessageBox.Show("Il valore imputato deve essere compreso tra 3,5 m3 e 46 m3")
                     txtuno.Text = ""
@@ -755,7 +755,7 @@ Partial Public Class Form1
             ElseIf cmbPrimaselez.SelectedIndex = 5 And cmbsecondascelta.SelectedIndex = 4 Then
 
                 If txtuno.Text >= 3.5 And txtuno.Text <= 46 Then
-                    cheape = 1902.5 * txtuno.Text + 14587
+                    prezzo = 1902.5 * txtuno.Text + 14587
                 Else
                     MessageBox.Show("Il valore imputato deve essere compreso tra 3,5 m3 e 46 m3")
                     txtuno.Text = ""
@@ -763,7 +763,7 @@ Partial Public Class Form1
             ElseIf cmbPrimaselez.SelectedIndex = 5 And cmbsecondascelta.SelectedIndex = 5 Then
 
                 If txtuno.Text >= 5 And txtuno.Text <= 24 Then
-                    cheape = 1466.4 * txtuno.Text + 16236
+                    prezzo = 1466.4 * txtuno.Text + 16236
                 Else
                     MessageBox.Show("Il valore imputato deve essere compreso tra 5 m3 e 24 m3")
                     txtuno.Text = ""
@@ -771,7 +771,7 @@ Partial Public Class Form1
             ElseIf cmbPrimaselez.SelectedIndex = 5 And cmbsecondascelta.SelectedIndex = 6 Then
 
                 If txtuno.Text >= 5 And txtuno.Text <= 24 Then
-                    cheape = 1532.7 * txtuno.Text + 23486
+                    prezzo = 1532.7 * txtuno.Text + 23486
                 Else
                     MessageBox.Show("Il valore imputato deve essere compreso tra 5 m3 e 24 m3")
                     txtuno.Text = ""
@@ -779,7 +779,7 @@ Partial Public Class Form1
             ElseIf cmbPrimaselez.SelectedIndex = 5 And cmbsecondascelta.SelectedIndex = 7 Then
 
                 If txtuno.Text >= 7 And txtuno.Text <= 50 Then
-                    cheape = 1461.2 * txtuno.Text + 17692
+                    prezzo = 1461.2 * txtuno.Text + 17692
                 Else
                     MessageBox.Show("Il valore imputato deve essere compreso tra 7 m3 e 50 m3")
                     txtuno.Text = ""
@@ -787,7 +787,7 @@ Partial Public Class Form1
             ElseIf cmbPrimaselez.SelectedIndex = 6 And cmbsecondascelta.SelectedIndex = 0 Then
 
                 If txtuno.Text >= 250 And txtuno.Text <= 10800 Then
-                    cheape = 6.221 * txtuno.Text + 4764
+                    prezzo = 6.221 * txtuno.Text + 4764
                 Else
                     MessageBox.Show("Il valore imputato deve essere compreso tra 250kg e 10800kg")
                     txtuno.Text = ""
@@ -796,7 +796,7 @@ Partial Public Class Form1
 
                 If txtuno.Text >= 450 And txtuno.Text <= 2500 Then
                     ' 450 gives 4468.5 − 2852 = 1616.5.
-                    cheape = 9.93 * txtuno.Text - 2852
+                    prezzo = 9.93 * txtuno.Text - 2852
                 Else
                     MessageBox.Show("Il valore imputato deve essere compreso tra 450 kg e 2500 kg")
                     txtuno.Text = ""
@@ -805,14 +805,14 @@ Partial Public Class Form1
 
 
                 If txtuno.Text >= 1100 And txtuno.Text <= 8000 Then
-                    cheape = 6.4893 * txtuno.Text + 2543
+                    prezzo = 6.4893 * txtuno.Text + 2543
                 Else
                     MessageBox.Show("Il valore imputato deve essere compreso tra 1100 e 8000 kg")
                     txtuno.Text = ""
                 End If
             ElseIf cmbPrimaselez.SelectedIndex = 7 And cmbsecondascelta.SelectedIndex = 2 Then
                 If txtuno.Text >= 4800 And txtuno.Text <= 12000 Then
-                    cheape = 5.6406 * txtuno.Text + 16353
+                    prezzo = 5.6406 * txtuno.Text + 16353
                 Else
                     MessageBox.Show("Il valore imputato deve essere compreso tra 4800 e 12000 kg")
                     txtuno.Text = ""
@@ -822,7 +822,7 @@ Partial Public Class Form1
 
 
                 If txtuno.Text >= 450 And txtuno.Text <= 3700 Then
-                    cheape = 6.2946 * txtuno.Text + 1526
+                    prezzo = 6.2946 * txtuno.Text + 1526
                 Else
                     MessageBox.Show("Il valore imputato deve essere compreso tra 450 e 3700 kg")
                     txtuno.Text = ""
@@ -831,7 +831,7 @@ Partial Public Class Form1
 
 
                 If txtuno.Text >= 1500 And txtuno.Text <= 8000 Then
-                    cheape = 4.22 * txtuno.Text + 1266
+                    prezzo = 4.22 * txtuno.Text + 1266
                 Else
                     MessageBox.Show("Il valore imputato deve essere compreso tra 1500 e 8000 kg")
                     txtuno.Text = ""
@@ -841,7 +841,7 @@ Partial Public Class Form1
             ElseIf cmbPrimaselez.SelectedIndex = 8 And cmbsecondascelta.SelectedIndex = 0 Then
 
                 If txtuno.Text >= 62 And txtuno.Text <= 6000 Then
-                    cheape = 8.3844 * txtuno.Text + 325
+                    prezzo = 8.3844 * txtuno.Text + 325
                 Else
                     MessageBox.Show("Il valore imputato deve essere compreso tra 62kg e 6000kg")
                     txtuno.Text = ""
@@ -852,7 +852,7 @@ Partial Public Class Form1
                 If txtdue.Text >= 300 And txtdue.Text <= 1750 Then
                     If txtuno.Text >= 1 And txtuno.Text <= 7 Then
                         ' Example: 1000 and 3 give 9721.5 + 1578.93 + 452 = 11752.43.
-                        cheape = 9.7215 * txtdue.Text + 526.31 * txtuno.Text + 452
+                        prezzo = 9.7215 * txtdue.Text + 526.31 * txtuno.Text + 452
                     Else
                         MessageBox.Show("Il valore imputato deve essere compreso tra 1m e 7m")
                         txtuno.Text = ""
@@ -874,21 +874,21 @@ Partial Public Class Form1
             If cmbPrimaselez.SelectedIndex = 0 And cmbsecondascelta.SelectedIndex = 0 Then
                 If txtuno.Text >= 280 And txtuno.Text <= 430 Then
                     ' 280 gives 10739.12 − 5195 = 5544.12.
-                    cheape = 38.354 * txtuno.Text - 5195
+                    prezzo = 38.354 * txtuno.Text - 5195
                 Else
                     MessageBox.Show("Il valore imputato deve essere compreso tra 280kg e 430kg")
                     txtuno.Text = ""
                 End If
             ElseIf cmbPrimaselez.SelectedIndex = 0 And cmbsecondascelta.SelectedIndex = 1 Then
                 If txtuno.Text >= 210 And txtuno.Text <= 500 Then
-                    cheape = 16.613 * txtuno.Text + 1275
+                    prezzo = 16.613 * txtuno.Text + 1275
                 Else
                     MessageBox.Show("Il valore imputato deve essere compreso tra 210kg e 500kg")
                     txtuno.Text = ""
                 End If
             ElseIf cmbPrimaselez.SelectedIndex = 0 And cmbsecondascelta.SelectedIndex = 2 Then
                 If txtuno.Text >= 320 And txtuno.Text <= 850 Then
-                    cheape = 17.651 * txtuno.Text + 5626
+                    prezzo = 17.651 * txtuno.Text + 5626
                 Else
                     MessageBox.Show("Il valore imputato deve essere compreso tra 320kg e 850kg")
                     txtuno.Text = ""
@@ -896,14 +896,14 @@ Partial Public Class Form1
             ElseIf cmbPrimaselez.SelectedIndex = 0 And cmbsecondascelta.SelectedIndex = 3 Then
                 If txtuno.Text >= 350 And txtuno.Text <= 850 Then
                     ' 350 gives 7619.85 − 673 = 6946.85.
-                    cheape = 21.771 * txtuno.Text - 673
+                    prezzo = 21.771 * txtuno.Text - 673
                 Else
                     MessageBox.Show("Il valore imputato deve essere compreso tra 350kg e 850kg")
                     txtuno.Text = ""
                 End If
             ElseIf cmbPrimaselez.SelectedIndex = 0 And cmbsecondascelta.SelectedIndex = 4 Then
                 If txtuno.Text >= 50 And txtuno.Text <= 400 Then
-                    cheape = 18.035 * txtuno.Text + 1764
+                    prezzo = 18.035 * txtuno.Text + 1764
                 Else
                     MessageBox.Show("Il valore imputato deve essere compreso tra 320kg e 850kg")
                     txtuno.Text = ""
@@ -912,70 +912,70 @@ Partial Public Class Form1
                 ' The fixed-price entries in this group require at least 1, so an empty box is
                 ' rejected with a message.
                 If txtuno.Text >= 1 And txtuno.Text <= 9999999 Then
-                    cheape = 6116
+                    prezzo = 6116
                 Else
                     MessageBox.Show("Il valore imputato deve essere compreso prezzo fisso")
                     txtuno.Text = ""
                 End If
             ElseIf cmbPrimaselez.SelectedIndex = 0 And cmbsecondascelta.SelectedIndex = 6 Then
                 If txtuno.Text >= 185 And txtuno.Text <= 350 Then
-                    cheape = 11.906 * txtuno.Text + 1785
+                    prezzo = 11.906 * txtuno.Text + 1785
                 Else
                     MessageBox.Show("Il valore imputato deve essere copreso tra 185 e 350 kg ")
                     txtuno.Text = ""
                 End If
             ElseIf cmbPrimaselez.SelectedIndex = 0 And cmbsecondascelta.SelectedIndex = 7 Then
                 If txtuno.Text >= 1 And txtuno.Text <= 9999999 Then
-                    cheape = 1470
+                    prezzo = 1470
                 Else
                     MessageBox.Show("Il valore imputato deve essere compreso prezzo fisso")
                     txtuno.Text = ""
                 End If
             ElseIf cmbPrimaselez.SelectedIndex = 0 And cmbsecondascelta.SelectedIndex = 8 Then
                 If txtuno.Text >= 290 And txtuno.Text <= 680 Then
-                    cheape = 5.6768 * txtuno.Text + 6567
+                    prezzo = 5.6768 * txtuno.Text + 6567
                 Else
                     MessageBox.Show("Il valore imputato deve essere copreso tra 290 e 680 kg ")
                     txtuno.Text = ""
                 End If
             ElseIf cmbPrimaselez.SelectedIndex = 0 And cmbsecondascelta.SelectedIndex = 9 Then
                 If txtuno.Text >= 1 And txtuno.Text <= 9999999 Then
-                    cheape = 12500
+                    prezzo = 12500
                 Else
                     MessageBox.Show("Il valore imputato deve essere copreso prezzo fisso")
                     txtuno.Text = ""
                 End If
             ElseIf cmbPrimaselez.SelectedIndex = 0 And cmbsecondascelta.SelectedIndex = 10 Then
                 If txtuno.Text >= 1 And txtuno.Text <= 9999999 Then
-                    cheape = 1100
+                    prezzo = 1100
                 Else
                     MessageBox.Show("Il valore imputato deve essere copreso prezzo fisso")
                     txtuno.Text = ""
                 End If
             ElseIf cmbPrimaselez.SelectedIndex = 0 And cmbsecondascelta.SelectedIndex = 11 Then
                 If txtuno.Text >= 1 And txtuno.Text <= 9999999 Then
-                    cheape = 1530
+                    prezzo = 1530
                 Else
                     MessageBox.Show("Il valore imputato deve essere copreso prezzo fisso")
                     txtuno.Text = ""
                 End If
             ElseIf cmbPrimaselez.SelectedIndex = 0 And cmbsecondascelta.SelectedIndex = 12 Then
                 If txtuno.Text >= 1 And txtuno.Text <= 9999999 Then
-                    cheape = 1682
+                    prezzo = 1682
                 Else
                     MessageBox.Show("Il valore imputato deve essere copreso prezzo fisso")
                     txtuno.Text = ""
                 End If
             ElseIf cmbPrimaselez.SelectedIndex = 0 And cmbsecondascelta.SelectedIndex = 13 Then
                 If txtuno.Text >= 1 And txtuno.Text <= 9999999 Then
-                    cheape = 489
+                    prezzo = 489
                 Else
                     MessageBox.Show("Il valore imputato deve essere copreso prezzo fisso")
                     txtuno.Text = ""
                 End If
             ElseIf cmbPrimaselez.SelectedIndex = 0 And cmbsecondascelta.SelectedIndex = 14 Then
                 If txtuno.Text >= 1 And txtuno.Text <= 9999999 Then
-                    cheape = 1893
+                    prezzo = 1893
                 Else
                     MessageBox.Show("Il valore imputato deve essere copreso prezzo fisso")
                     txtuno.Text = ""
@@ -991,7 +991,7 @@ Partial Public Class Form1
 
                 'erpici
                 If txtuno.Text >= 180 And txtuno.Text <= 650 Then
-                    cheape = 18.164 * txtuno.Text + 3896
+                    prezzo = 18.164 * txtuno.Text + 3896
                 Else
                     MessageBox.Show("Il valore imputato deve essere compreso tra 180kg e 650kg")
                     txtuno.Text = ""
@@ -1000,7 +1000,7 @@ Partial Public Class Form1
             ElseIf cmbPrimaselez.SelectedIndex = 1 And cmbsecondascelta.SelectedIndex = 1 Then
 
                 If txtuno.Text >= 6 And txtuno.Text <= 28 Then
-                    cheape = 247.16 * txtuno.Text + 11826
+                    prezzo = 247.16 * txtuno.Text + 11826
                 Else
                     MessageBox.Show("Il valore imputato deve essere compreso tra 6 e 28")
                     txtuno.Text = ""
@@ -1010,7 +1010,7 @@ Partial Public Class Form1
                 ' A lower bound of 0 lets an empty box through, since it was turned into "0" at
                 ' the top.
                 If txtuno.Text >= 0 And txtuno.Text <= 950000000 Then
-                    cheape = 19810
+                    prezzo = 19810
                 Else
                     MessageBox.Show("Il valore imputato puo essere anche zero")
                     txtuno.Text = ""
@@ -1019,7 +1019,7 @@ Partial Public Class Form1
             ElseIf cmbPrimaselez.SelectedIndex = 1 And cmbsecondascelta.SelectedIndex = 3 Then
 
                 If txtuno.Text >= 0 And txtuno.Text <= 950000000 Then
-                    cheape = 25000
+                    prezzo = 25000
                 Else
                     MessageBox.Show("Il valore imputato puo essere anche zero")
                     txtuno.Text = ""
@@ -1028,7 +1028,7 @@ Partial Public Class Form1
             ElseIf cmbPrimaselez.SelectedIndex = 1 And cmbsecondascelta.SelectedIndex = 4 Then
 
                 If txtuno.Text >= 0 And txtuno.Text <= 950000000 Then
-                    cheape = 35000
+                    prezzo = 35000
                 Else
                     MessageBox.Show("Il valore imputato puo essere anche zero")
                     txtuno.Text = ""
@@ -1040,7 +1040,7 @@ Partial Public Class Form1
                 'rulli
 
                 If txtuno.Text >= 50 And txtuno.Text <= 190 Then
-                    cheape = 23.337 * txtuno.Text + 1759
+                    prezzo = 23.337 * txtuno.Text + 1759
                 Else
                     MessageBox.Show("Il valore imputato deve essere compreso tra 50kg e 190kg")
                     txtuno.Text = ""
@@ -1048,7 +1048,7 @@ Partial Public Class Form1
             ElseIf cmbPrimaselez.SelectedIndex = 2 And cmbsecondascelta.SelectedIndex = 1 Then
 
                 If txtuno.Text >= 150 And txtuno.Text <= 550 Then
-                    cheape = 12.92 * txtuno.Text + 5434
+                    prezzo = 12.92 * txtuno.Text + 5434
                 Else
                     MessageBox.Show("Il valore imputato deve essere compreso tra 150kg e 390kg")
                     txtuno.Text = ""
@@ -1065,7 +1065,7 @@ Partial Public Class Form1
 
 
                 If txtuno.Text >= 220 And txtuno.Text <= 840 Then
-                    cheape = 18.484 * txtuno.Text + 3612
+                    prezzo = 18.484 * txtuno.Text + 3612
                 Else
                     MessageBox.Show("Il valore imputato deve essere compreso tra 220kg e 840kg")
                     txtuno.Text = ""
@@ -1080,28 +1080,28 @@ Partial Public Class Form1
                 'TM SEMINA
 
                 If txtuno.Text >= 1.65 And txtuno.Text <= 5.7 Then
-                    cheape = 1042.7 * txtuno.Text + 3231
+                    prezzo = 1042.7 * txtuno.Text + 3231
                 Else
                     MessageBox.Show("Il valore imputato deve essere compreso tra 1,65 e 5,7 m")
                     txtuno.Text = ""
                 End If
             ElseIf cmbPrimaselez.SelectedIndex = 3 And cmbsecondascelta.SelectedIndex = 1 Then
                 If txtuno.Text >= 1.8 And txtuno.Text <= 8.6 Then
-                    cheape = 1781.6 * txtuno.Text + 4203
+                    prezzo = 1781.6 * txtuno.Text + 4203
                 Else
                     MessageBox.Show("Il valore imputato deve essere compreso tra 1,8 e 8,6 m")
                     txtuno.Text = ""
                 End If
             ElseIf cmbPrimaselez.SelectedIndex = 3 And cmbsecondascelta.SelectedIndex = 2 Then
                 If txtuno.Text >= 1.46 And txtuno.Text <= 4.8 Then
-                    cheape = 1174.1 * txtuno.Text + 4029
+                    prezzo = 1174.1 * txtuno.Text + 4029
                 Else
                     MessageBox.Show("Il valore imputato deve essere compreso tra 1,46 e 4,8 m")
                     txtuno.Text = ""
                 End If
             ElseIf cmbPrimaselez.SelectedIndex = 3 And cmbsecondascelta.SelectedIndex = 3 Then
                 If txtuno.Text >= 1.4 And txtuno.Text <= 9.18 Then
-                    cheape = 1884 * txtuno.Text + 6921
+                    prezzo = 1884 * txtuno.Text + 6921
                 Else
                     MessageBox.Show("Il valore imputato deve essere compreso tra 1,4 e 9,18 m")
                     txtuno.Text = ""
@@ -1117,7 +1117,7 @@ Partial Public Class Form1
                 If txtuno.Text >= 0 And txtuno.Text <= 9000000000 Then
                     ' Same fixed-price pattern with a lower bound of 0. The value only has to be
                     ' numeric and not above the limit.
-                    cheape = 7805
+                    prezzo = 7805
                 Else
                     MessageBox.Show("Il valore imputato puo essere anche zero prezzo fisso")
                     txtuno.Text = ""
@@ -1130,7 +1130,7 @@ Partial Public Class Form1
                 'Fustirapide
                 'Fustirapide
                 If txtuno.Text >= 88 And txtuno.Text <= 380 Then
-                    cheape = 38.217 * txtuno.Text + 6401
+                    prezzo = 38.217 * txtuno.Text + 6401
                 Else
 
                     MessageBox.Show("Il valore imputato deve essere compreso tra 88 e 380 kg")
@@ -1141,7 +1141,7 @@ Partial Public Class Form1
                 'Fustirapide
 
                 If txtuno.Text >= 190 And txtuno.Text <= 370 Then
-                    cheape = 32.029 * txtuno.Text + 17057
+                    prezzo = 32.029 * txtuno.Text + 17057
                 Else
                     MessageBox.Show("Il valore imputato deve essere compreso tra 190 e 370 kg")
                     txtuno.Text = ""
@@ -1155,7 +1155,7 @@ Partial Public Class Form1
                 'Fustirapide
 
                 If txtuno.Text >= 0 And txtuno.Text <= 9000000000 Then
-                    cheape = 16232
+                    prezzo = 16232
                 Else
                     MessageBox.Show("Il valore imputato puo essere anche zero prezzo fisso")
                     txtuno.Text = ""
@@ -1164,7 +1164,7 @@ Partial Public Class Form1
                 'Fustirapide
                 'Fustirapide
                 If txtuno.Text >= 0 And txtuno.Text <= 9000000000 Then
-                    cheape = 26267
+                    prezzo = 26267
                 Else
                     MessageBox.Show("Il valore imputato puo essere anche zero prezzo fisso")
                     txtuno.Text = ""
@@ -1177,7 +1177,7 @@ Partial Public Class Form1
                 'sollevatore, forche
                 'sollevatore, forche
                 If txtuno.Text >= 0 And txtuno.Text <= 9000000000 Then
-                    cheape = 21619
+                    prezzo = 21619
                 Else
                     MessageBox.Show("Il valore imputato puo essere anche zero prezzo fisso")
                     txtuno.Text = ""
@@ -1190,7 +1190,7 @@ Partial Public Class Form1
                 'sollevatore, forche
                 'sollevatore, forche
                 If txtuno.Text >= 0 And txtuno.Text <= 9000000000 Then
-                    cheape = 26520
+                    prezzo = 26520
                 Else
                     MessageBox.Show("Il valore imputato puo essere anche zero prezzo fisso")
                     txtuno.Text = ""
@@ -1211,7 +1211,7 @@ Partial Public Class Form1
                 'pirolisi
                 If txtuno.Text >= 0.25 And txtuno.Text <= 0.9 Then
                     ' 0.25 gives 161 + 391 = 552.
-                    cheape = 644 * txtuno.Text + 391
+                    prezzo = 644 * txtuno.Text + 391
                 Else
                     MessageBox.Show("Il valore imputato deve essere compreso tra 0,25 kWe e 0,9 kWe")
                     txtuno.Text = ""
@@ -1225,7 +1225,7 @@ Partial Public Class Form1
                 'cogenerazzione
                 If txtuno.Text >= 0.38 And txtuno.Text <= 0.9 Then
                     ' 0.38 gives 601.81 + 247 = 848.81.
-                    cheape = 1583.7 * txtuno.Text + 247
+                    prezzo = 1583.7 * txtuno.Text + 247
                 Else
                     MessageBox.Show("Il valore imputato deve essere compreso tra 0,38 kWe e 0,9 kWe")
                     txtuno.Text = ""
@@ -1237,22 +1237,22 @@ Partial Public Class Form1
                 'ESSICCATORE
                 'ESSICCATORE
                 'ESSICCATORE
-                cheape = 420.73
+                prezzo = 420.73
             ElseIf cmbPrimaselez.SelectedIndex = 3 Then
                 ' The range is checked but the price is fixed. The input only gates it.
                 If txtuno.Text >= 25 And txtuno.Text <= 35 Then
-                    cheape = 20840
+                    prezzo = 20840
                 Else
                     MessageBox.Show("Il valore imputato deve essere compreso tra 25CV e 35CV")
                     txtuno.Text = ""
                 End If
             ElseIf cmbPrimaselez.SelectedIndex = 4 Then
                 ' Fixed price with no input check, so the typed value is never read.
-                cheape = 113240
+                prezzo = 113240
             ElseIf cmbPrimaselez.SelectedIndex = 5 Then
 
                 If txtuno.Text >= 153 And txtuno.Text <= 175 Then
-                    cheape = 274400
+                    prezzo = 274400
                 Else
                     MessageBox.Show("Il valore imputato deve essere compreso tra 153CV e 175CV")
                     txtuno.Text = ""
@@ -1260,7 +1260,7 @@ Partial Public Class Form1
             ElseIf cmbPrimaselez.SelectedIndex = 6 Then
 
                 If txtuno.Text >= 11.3 And txtuno.Text <= 14.9 Then
-                    cheape = 1554.74
+                    prezzo = 1554.74
                 Else
                     MessageBox.Show("Il valore imputato deve essere compreso tra 11,3kg e 14,9kg")
                     txtuno.Text = ""
@@ -1269,7 +1269,7 @@ Partial Public Class Form1
 
                 If txtuno.Text >= 280 And txtuno.Text <= 2700 Then
                     ' 280 gives 2178.04 + 21139 = 23317.04.
-                    cheape = 7.7787 * txtuno.Text + 21139
+                    prezzo = 7.7787 * txtuno.Text + 21139
                 Else
                     MessageBox.Show("Il valore imputato deve essere compreso tra 280Kg e 2700kg")
                     txtuno.Text = ""
@@ -1278,7 +1278,7 @@ Partial Public Class Form1
 
                 If txtuno.Text >= 59 And txtuno.Text <= 140 Then
                     ' 59 gives 27314.64 + 29406 = 56720.64.
-                    cheape = 462.96 * txtuno.Text + 29406
+                    prezzo = 462.96 * txtuno.Text + 29406
                 Else
                     MessageBox.Show("Il valore imputato deve essere compreso tra 59CV e 140CV")
                     txtuno.Text = ""
@@ -1293,7 +1293,7 @@ Partial Public Class Form1
                 If txtuno.Text >= 490 And txtuno.Text <= 3650 Then
                     If txtdue.Text >= 1500 And txtdue.Text <= 8000 Then
                         ' Example: 1000 and 3000 give 4240.82 + 1990 + 1770 = 8000.82.
-                        cheape = 4240.82 + 1.99 * txtuno.Text + 0.59 * txtdue.Text
+                        prezzo = 4240.82 + 1.99 * txtuno.Text + 0.59 * txtdue.Text
                     Else
                         MessageBox.Show("Il valore imputato deve essere compreso tra 1500 e 8000 Kg")
                         txtdue.Text = ""
@@ -1304,14 +1304,14 @@ Partial Public Class Form1
                 End If
             ElseIf cmbPrimaselez.SelectedIndex = 0 And cmbsecondascelta.SelectedIndex = 1 Then
                 If txtuno.Text >= 1450 And txtuno.Text <= 6000 Then
-                    cheape = 4.0192 * txtuno.Text + 11346
+                    prezzo = 4.0192 * txtuno.Text + 11346
                 Else
                     MessageBox.Show("Il valore imputato deve essere compreso tra 1450 e 6000 Kg")
                     txtuno.Text = ""
                 End If
             ElseIf cmbPrimaselez.SelectedIndex = 0 And cmbsecondascelta.SelectedIndex = 2 Then
                 If txtuno.Text >= 1900 And txtuno.Text <= 5500 Then
-                    cheape = 2.7408 * txtuno.Text + 14760
+                    prezzo = 2.7408 * txtuno.Text + 14760
                 Else
                     MessageBox.Show("Il valore imputato deve essere compreso tra 1900 e 5500 Kg")
                     txtuno.Text = ""
@@ -1322,7 +1322,7 @@ Partial Public Class Form1
                     If txtdue.Text >= 10500 And txtdue.Text <= 14000 Then
                         ' The large negative constant is offset by the required minimums. 1370 and
                         ' 10500 give −76314.2 + 19536.2 + 72345 = 15567.
-                        cheape = -76314.2 + 14.26 * txtuno.Text + 6.89 * txtdue.Text
+                        prezzo = -76314.2 + 14.26 * txtuno.Text + 6.89 * txtdue.Text
                     Else
                         MessageBox.Show("Il valore imputato deve essere compreso tra 10500 e 14000 Kg")
                         txtdue.Text = ""
@@ -1334,14 +1334,14 @@ Partial Public Class Form1
             ElseIf cmbPrimaselez.SelectedIndex = 1 And cmbsecondascelta.SelectedIndex = 0 Then
                 If txtuno.Text >= 1150 And txtuno.Text <= 2650 Then
                     ' 1150 gives 5899.5 − 263.05 = 5636.45.
-                    cheape = 5.13 * txtuno.Text - 263.05
+                    prezzo = 5.13 * txtuno.Text - 263.05
                 Else
                     MessageBox.Show("Il valore imputato deve essere compreso tra 1150 e 2650 Kg")
                     txtuno.Text = ""
                 End If
             ElseIf cmbPrimaselez.SelectedIndex = 1 And cmbsecondascelta.SelectedIndex = 1 Then
                 If txtuno.Text >= 1350 And txtuno.Text <= 3100 Then
-                    cheape = 5.1 * txtuno.Text + 1514.1
+                    prezzo = 5.1 * txtuno.Text + 1514.1
                 Else
                     MessageBox.Show("Il valore imputato deve essere compreso tra 1350 kg e 3100 kg")
                     txtuno.Text = ""
@@ -1349,7 +1349,7 @@ Partial Public Class Form1
             ElseIf cmbPrimaselez.SelectedIndex = 1 And cmbsecondascelta.SelectedIndex = 2 Then
                 If txtuno.Text >= 920 And txtuno.Text <= 2550 Then
                     ' 920 gives 12153.2 − 5839.7 = 6313.5.
-                    cheape = 13.21 * txtuno.Text - 5839.7
+                    prezzo = 13.21 * txtuno.Text - 5839.7
                 Else
                     MessageBox.Show("Il valore imputato deve essere compreso tra 920kg e 2550kg")
                     txtuno.Text = ""
@@ -1360,7 +1360,7 @@ Partial Public Class Form1
                     ' Reached for any second selection under cmbPrimaselez 2.
                     If txtdue.Text >= 4.2 And txtdue.Text <= 10.1 Then
                         ' Example: 100 and 6 give 28184.66 + 133420 + 23106.9 = 184711.56.
-                        cheape = 28184.66 + 1334.2 * txtuno.Text + 3851.15 * txtdue.Text
+                        prezzo = 28184.66 + 1334.2 * txtuno.Text + 3851.15 * txtdue.Text
                     Else
                         MessageBox.Show("Il valore imputato deve essere compreso tra 4,2 e 10,1 m")
                         txtdue.Text = ""
@@ -1372,7 +1372,7 @@ Partial Public Class Form1
             ElseIf cmbPrimaselez.SelectedIndex = 3 And cmbsecondascelta.SelectedIndex = 0 Then
                 'silos Chioccia
                 If txtuno.Text >= 350 And txtuno.Text <= 750 Then
-                    cheape = 21601.22 + 81.57 * txtuno.Text
+                    prezzo = 21601.22 + 81.57 * txtuno.Text
                 Else
                     MessageBox.Show("Il valore imputato deve essere compreso tra 350 e 750 mm")
                     txtuno.Text = ""
@@ -1382,7 +1382,7 @@ Partial Public Class Form1
                 If txtuno.Text >= 280 And txtuno.Text <= 2450 Then
                     If txtdue.Text >= 300 And txtdue.Text <= 1020 Then
                         ' Example: 1000 and 500 give 41706.06 + 27380 + 9290 = 78376.06.
-                        cheape = 41706.06 + 27.38 * txtuno.Text + 18.58 * txtdue.Text
+                        prezzo = 41706.06 + 27.38 * txtuno.Text + 18.58 * txtdue.Text
                     Else
                         MessageBox.Show("Il valore imputato deve essere compreso tra 300 e 1020 mm")
                         txtdue.Text = ""
@@ -1398,7 +1398,7 @@ Partial Public Class Form1
                     If txtdue.Text >= 12.9 And txtdue.Text <= 125 Then
                         ' txtdue feeds the 286.86 term and txtuno the 2812.84 term. At the
                         ' minimums 3.8 and 12.9, −9193.15 + 3700.49 + 10688.79 = 5196.14.
-                        cheape = -9193.15 + 286.86 * txtdue.Text + 2812.84 * txtuno.Text
+                        prezzo = -9193.15 + 286.86 * txtdue.Text + 2812.84 * txtuno.Text
                     Else
                         MessageBox.Show("Il valore imputato deve essere compreso tra 12,9 e 125 kNm ")
                         txtdue.Text = ""
@@ -1410,7 +1410,7 @@ Partial Public Class Form1
                 End If
             ElseIf cmbPrimaselez.SelectedIndex = 4 And cmbsecondascelta.SelectedIndex = 1 Then
                 If txtuno.Text >= 13 And txtuno.Text <= 85 Then
-                    cheape = 5667.8 + 247.87 * txtuno.Text
+                    prezzo = 5667.8 + 247.87 * txtuno.Text
                 Else
                     MessageBox.Show("Il valore imputato deve essere compreso tra 13 e 85 Kg")
                     txtuno.Text = ""
@@ -1420,7 +1420,7 @@ Partial Public Class Form1
                 If txtuno.Text >= 4 And txtuno.Text <= 9.5 Then
                     If txtdue.Text >= 11 And txtdue.Text <= 102 Then
                         ' At the minimums 4 and 11, −3654.22 + 1561.34 + 12592.92 = 10500.04.
-                        cheape = -3654.22 + 141.94 * txtdue.Text + 3148.23 * txtuno.Text
+                        prezzo = -3654.22 + 141.94 * txtdue.Text + 3148.23 * txtuno.Text
                     Else
                         MessageBox.Show("Il valore imputato deve essere compreso tra 11 e 102 KNm")
                         txtdue.Text = ""
@@ -1433,7 +1433,7 @@ Partial Public Class Form1
             ElseIf cmbPrimaselez.SelectedIndex = 5 Then
                 ' Reached for any second selection. 800 gives 3627.84 − 3323.8 = 304.04.
                 If txtuno.Text >= 800 And txtuno.Text <= 2322 Then
-                    cheape = 4.5348 * txtuno.Text - 3323.8
+                    prezzo = 4.5348 * txtuno.Text - 3323.8
                 Else
                     MessageBox.Show("Il valore imputato deve essere compreso tra 800 e 2322 mm")
                     txtuno.Text = ""
@@ -1443,7 +1443,7 @@ Partial Public Class Form1
                 'muletto euro
                 If txtuno.Text >= 95 And txtuno.Text <= 170 Then
                     ' 95 gives 125856 − 17590 = 108266.
-                    cheape = 1324.8 * txtuno.Text - 17590
+                    prezzo = 1324.8 * txtuno.Text - 17590
                 Else
                     MessageBox.Show("Il valore imputato deve essere compreso tra 95 e 170 kW")
                     txtuno.Text = ""
@@ -1452,7 +1452,7 @@ Partial Public Class Form1
                 ' muletto pesante
                 'muletto pesante
                 If txtuno.Text >= 1900 And txtuno.Text <= 2900 Then
-                    cheape = 25.932 * txtuno.Text + 6562.7
+                    prezzo = 25.932 * txtuno.Text + 6562.7
                 Else
                     MessageBox.Show("Il valore imputato deve essere compreso tra 1900 e 2900 kg")
                     txtuno.Text = ""
@@ -1463,7 +1463,7 @@ Partial Public Class Form1
                 If txtuno.Text >= 400 And txtuno.Text <= 1100 Then
                     ' Reached for any second selection under cmbPrimaselez 7. The same holds for
                     ' the single-formula entries after it.
-                    cheape = 223.88 * txtuno.Text + 39893
+                    prezzo = 223.88 * txtuno.Text + 39893
                 Else
                     MessageBox.Show("Il valore imputato deve essere compreso tra 400 e 1100 m")
                     txtuno.Text = ""
@@ -1474,7 +1474,7 @@ Partial Public Class Form1
                 'minipala
                 If txtuno.Text >= 30 And txtuno.Text <= 170 Then
                     ' 30 gives 4321.2 − 2628.1 = 1693.1.
-                    cheape = 144.04 * txtuno.Text - 2628.1
+                    prezzo = 144.04 * txtuno.Text - 2628.1
                 Else
                     MessageBox.Show("Il valore imputato deve essere compreso tra 30 e 170 kN")
                     txtuno.Text = ""
@@ -1483,7 +1483,7 @@ Partial Public Class Form1
                 'nebulizzatore
                 If txtuno.Text >= 1.4 And txtuno.Text <= 4.8 Then
                     ' 1.4 gives 1545.32 − 1102.9 = 442.42.
-                    cheape = 1103.8 * txtuno.Text - 1102.9
+                    prezzo = 1103.8 * txtuno.Text - 1102.9
                 Else
                     MessageBox.Show("Il valore imputato deve essere compreso tra 1,4 e 4,8 kW")
                     txtuno.Text = ""
@@ -1491,7 +1491,7 @@ Partial Public Class Form1
             ElseIf cmbPrimaselez.SelectedIndex = 10 Then
                 'vaglio
                 If txtuno.Text >= 1 And txtuno.Text <= 6.4 Then
-                    cheape = 207.99 * txtuno.Text + 126.95
+                    prezzo = 207.99 * txtuno.Text + 126.95
                 Else
                     MessageBox.Show("Il valore imputato deve essere compreso tra 1 e 6,4 kW")
                     txtuno.Text = ""
@@ -1500,7 +1500,7 @@ Partial Public Class Form1
                 'rimorchio
                 If txtuno.Text >= 110 And txtuno.Text <= 4500 Then
                     ' 110 gives 1628.66 − 318.41 = 1310.25.
-                    cheape = 14.806 * txtuno.Text - 318.41
+                    prezzo = 14.806 * txtuno.Text - 318.41
                 Else
                     MessageBox.Show("Il valore imputato deve essere compreso tra 110 e 4500 Kg")
                     txtuno.Text = ""
@@ -1510,7 +1510,7 @@ Partial Public Class Form1
                 If txtuno.Text >= 150 And txtuno.Text <= 890 Then
                     If txtdue.Text >= 1500 And txtdue.Text <= 4500 Then
                         ' Example: 500 and 3000 give 8679.27 + 11370 + 6900 = 26949.27.
-                        cheape = 8679.27 + 22.74 * txtuno.Text + 2.3 * txtdue.Text
+                        prezzo = 8679.27 + 22.74 * txtuno.Text + 2.3 * txtdue.Text
                     Else
                         MessageBox.Show("Il valore imputato deve essere compreso tra 1500 e 4500 Kg")
                         txtdue.Text = ""
@@ -1524,7 +1524,7 @@ Partial Public Class Form1
                 If txtuno.Text >= 455 And txtuno.Text <= 18000 Then
                     If txtdue.Text >= 130 And txtdue.Text <= 800 Then
                         ' At the minimums 455 and 130, −3776.34 + 8326.5 + 7554.3 = 12104.46.
-                        cheape = -3776.34 + 18.3 * txtuno.Text + 58.11 * txtdue.Text
+                        prezzo = -3776.34 + 18.3 * txtuno.Text + 58.11 * txtdue.Text
                     Else
                         MessageBox.Show("Il valore imputato deve essere compreso tra 130 e 800 mm")
                         txtdue.Text = ""
@@ -1539,7 +1539,7 @@ Partial Public Class Form1
                 If txtuno.Text >= 295 And txtuno.Text <= 16000 Then
                     If txtdue.Text >= 130 And txtdue.Text <= 800 Then
                         ' At the minimums 295 and 130, −4120.88 + 3433.8 + 7098 = 6410.92.
-                        cheape = -4120.88 + 11.64 * txtuno.Text + 54.6 * txtdue.Text
+                        prezzo = -4120.88 + 11.64 * txtuno.Text + 54.6 * txtdue.Text
                     Else
                         MessageBox.Show("Il valore imputato deve essere compreso tra 130 e 800 mm")
                         txtdue.Text = ""
@@ -1558,8 +1558,8 @@ Partial Public Class Form1
         '*****************************************************************************************************************************************************
         '*****************************************************************************************************************************************************
 
-        stringa = String.Format("Prezzo di riferimento {0:C}", cheape)
-        ' Any combination that left cheape at 0 is shown as a zero price, followed by Label6's
+        stringa = String.Format("Prezzo di riferimento {0:C}", prezzo)
+        ' Any combination that left prezzo at 0 is shown as a zero price, followed by Label6's
         ' text. A failed range check has emptied a box, and then the label is left empty.
         If txtuno.Text = "" Or txtdue.Text = "" Then
             prnlistino.Text = ""
