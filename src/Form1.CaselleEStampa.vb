@@ -351,10 +351,6 @@ Partial Public Class Form1
         Dim objArial As New XFont("Arial", 13, XFontStyleEx.Regular)
         Dim objArialB As New XFont("Arial", 13, XFontStyleEx.Bold)
 
-        'imposto le variabili per le dimensioni del Foglio 
-        Dim w As String = CType(ObjPagina.Width, String)
-        Dim h As String = CType(ObjPagina.Height, String)
-
         'stampo l'immagine 
         Dim flussoImmagine As New System.IO.MemoryStream()
         img.Save(flussoImmagine, System.Drawing.Imaging.ImageFormat.Png)
