@@ -385,15 +385,15 @@ Partial Public Class Form1
         objGrafico.DrawString(prnlistino.Text, objArialB, XBrushes.Black, New XRect(20, 700, 598, 30), XStringFormat.Center)
         objGrafico.DrawString(Label6.Text, objArial, XBrushes.Black, New XRect(297, 800, 298, 30), XStringFormat.Center)
         '        stampo il foglio 
-        Dim saveExcel As New SaveFileDialog
-        saveExcel.Title = "Salva in PdF"
-        saveExcel.AddExtension = True 'estensione del file
-        saveExcel.Filter = "Salva in Pdf (*.pdf)|*.pdf"
+        Dim salvaPdf As New SaveFileDialog
+        salvaPdf.Title = "Salva in PdF"
+        salvaPdf.AddExtension = True 'estensione del file
+        salvaPdf.Filter = "Salva in Pdf (*.pdf)|*.pdf"
         ' The dialog result is not read. A cancelled dialog leaves FileName empty, and the test
         ' below then exits without saving.
-        saveExcel.ShowDialog()
+        salvaPdf.ShowDialog()
         Dim nomefile As String
-        nomefile = saveExcel.FileName
+        nomefile = salvaPdf.FileName
 
         If nomefile = "" Then
             Exit Sub
@@ -401,9 +401,9 @@ Partial Public Class Form1
             ' The match is case-sensitive and needs the dot: "listino.PDF" becomes
             ' "listino.PDF.pdf", and "listinopdf" becomes "listinopdf.pdf".
             If nomefile.EndsWith(".pdf") Then
-                nomefile = saveExcel.FileName
+                nomefile = salvaPdf.FileName
             Else
-                nomefile = saveExcel.FileName + ".pdf"
+                nomefile = salvaPdf.FileName + ".pdf"
             End If
 
             ' Writes the file, then opens it with whatever program the system associates with that
